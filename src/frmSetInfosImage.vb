@@ -230,7 +230,7 @@ Public Class frmSetInfosImage
     End Sub
 
     Private Sub PictureBox_Photo_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox_Photo.MouseDoubleClick
-        Using grDst As Graphics = Nothing
+        Dim grDst As Graphics = Nothing
             Dim errMsg As String
             Dim TableMsg As String()
 
@@ -288,9 +288,9 @@ Public Class frmSetInfosImage
                 TableMsg = {V_Error, " - ", My.Application.Info.AssemblyName, "  Version ", My.Application.Info.Version.ToString}
                 MessageBox.Show(errMsg, String.Concat(TableMsg), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
-        End Using
+        If grDst IsNot Nothing Then grDst.Dispose()
 
-        ' This line is outside the Try block and the Using block, so the wait cursor is reset even
+        ' This line is outside the Try block, so the wait cursor is reset even
         ' after an error.
         Me.Cursor = Cursors.Default
     End Sub
