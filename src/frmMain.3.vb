@@ -176,7 +176,7 @@ Partial Public Class frmMain
                 Dim iOriginalHeight As Integer
                 ' A Bitmap opened from a file keeps that file locked until disposed, and it may
                 ' sit in the .tmp folder that is deleted once the run succeeds.
-                bmpTemp = New Bitmap(sDirDest)
+                bmpTemp = New Bitmap(sDirDest.Replace("\", IO.Path.DirectorySeparatorChar))
                 iOriginalWidth = bmpTemp.Size.Width
                 iOriginalHeight = bmpTemp.Size.Height
 
@@ -212,7 +212,7 @@ Partial Public Class frmMain
                     g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
                     g.DrawImage(bmpTemp, New Rectangle(0, 0, newImageWidth, newImageHeight), New Rectangle(0, 0, bmpTemp.Width, bmpTemp.Height), GraphicsUnit.Pixel)
                     ' Always saved as JPEG under the original file name, whatever its extension.
-                    objBitmap.Save(TextBox_RepDest.Text & TextBox_GalleryName.Text & "\images\" & ListView_Image.Items(i).Text, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    objBitmap.Save((TextBox_RepDest.Text & TextBox_GalleryName.Text & "\images\" & ListView_Image.Items(i).Text).Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
 
                 Catch ex As Exception
                     Throw New System.Exception(ex.Message)
@@ -257,7 +257,7 @@ Partial Public Class frmMain
                     g = Graphics.FromImage(objBitmapTn)
                     g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
                     g.DrawImage(bmpTemp, New Rectangle(0, 0, newImageWidth, newImageHeight), New Rectangle(0, 0, bmpTemp.Width, bmpTemp.Height), GraphicsUnit.Pixel)
-                    objBitmapTn.Save(TextBox_RepDest.Text & TextBox_GalleryName.Text & "\thumbnails\" & ListView_Image.Items(i).Text, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    objBitmapTn.Save((TextBox_RepDest.Text & TextBox_GalleryName.Text & "\thumbnails\" & ListView_Image.Items(i).Text).Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
 
                 Catch ex As Exception
                     Throw New System.Exception(ex.Message)
@@ -369,7 +369,7 @@ Partial Public Class frmMain
 
                     For Each sFile In aSourceFil
 
-                        sTmpFile = TextBox_RepDest.Text & sFile.Substring(sFile.LastIndexOf("\") + 1)
+                        sTmpFile = TextBox_RepDest.Text & sFile.Substring(sFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                         ' sCrtSerie stays empty, so a file already in the destination is kept and
                         ' only missing ones are copied.
                         If Not File.Exists(sTmpFile) Or sCrtSerie = "y" Then 'Le fichier ne porte pas à confusion on le copie

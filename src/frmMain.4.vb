@@ -43,7 +43,7 @@ Partial Public Class frmMain
             'Parcourons la Liste 
             For Each fileName As String In jpgFileEntries
                 'ListView
-                Dim sImageName As String = fileName.Substring(fileName.LastIndexOf("\") + 1)
+                Dim sImageName As String = fileName.Substring(fileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                 ' Rows are appended without clearing, so loading the same folder twice lists its
                 ' pictures twice.
                 ListviewItem = ListView_Image.Items.Add(sImageName)
@@ -57,7 +57,7 @@ Partial Public Class frmMain
                 ' If the file cannot be opened as a bitmap, width and height are not added, so
                 ' that row's date and folder sit at indexes 4 and 5.
                 Try
-                    oBitmap = New Bitmap(fileName)
+                    oBitmap = New Bitmap(fileName.Replace("\", IO.Path.DirectorySeparatorChar))
                     ListviewItem.SubItems.Add(oBitmap.Size.Width.ToString)
                     ListviewItem.SubItems.Add(oBitmap.Size.Height.ToString)
 
@@ -221,7 +221,7 @@ Partial Public Class frmMain
             If e.KeyCode = Keys.Enter Then
                 ' Enter opens the typed folder in Explorer; a missing folder is reported by the
                 ' handler below.
-                System.Diagnostics.Process.Start("explorer.exe", TextBox_RepSource.Text)
+                System.Diagnostics.Process.Start("explorer.exe", TextBox_RepSource.Text.Replace("\", IO.Path.DirectorySeparatorChar))
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message() & System.Environment.NewLine & " (TextBox_RepSource_KeyDown)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -245,7 +245,7 @@ Partial Public Class frmMain
     Private Sub TextBox_RepDest_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_RepDest.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                System.Diagnostics.Process.Start("explorer.exe", TextBox_RepDest.Text)
+                System.Diagnostics.Process.Start("explorer.exe", TextBox_RepDest.Text.Replace("\", IO.Path.DirectorySeparatorChar))
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message() & System.Environment.NewLine & " (TextBox_RepDest_KeyDown)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -54,7 +54,7 @@ Partial Public Class frmMain
             If Me.Button_Edit.Focused Then
                 frmSetInfosImage.Activate()
             End If
-            MyImage = New Bitmap(ImageFilename)
+            MyImage = New Bitmap(ImageFilename.Replace("\", IO.Path.DirectorySeparatorChar))
             Dim origHeight, origWidth, DestHeight, DestWidth As Integer
             origWidth = MyImage.Size.Width
             origHeight = MyImage.Size.Height
@@ -233,7 +233,7 @@ Partial Public Class frmMain
                     'Code for legacy TXT import ends here
                 Else
                     'here is code for the import of XML files - the actual file format!!
-                    Dim strDTDFilePath As String = FileName.Substring(0, FileName.LastIndexOf("\") + 1) & "xml_gallery.dtd"
+                    Dim strDTDFilePath As String = FileName.Substring(0, FileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1) & "xml_gallery.dtd"
                     If System.IO.File.Exists(strDTDFilePath) = False Then
                         Dim strSourceFilePath As String = System.AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles\xml_gallery.dtd"
                         If System.IO.File.Exists(strSourceFilePath) Then
@@ -311,12 +311,12 @@ Partial Public Class frmMain
                         End If
 
                         'Try To get image Size
-                        Dim RepSource As String = FileName.Substring(0, FileName.LastIndexOf("\") + 1) & FolderName & "\thumbnails\"
+                        Dim RepSource As String = FileName.Substring(0, FileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1) & FolderName & "\thumbnails\"
                         Dim MyTumpImage As System.Drawing.Bitmap = Nothing
                         Try
                             If strTmpWidth2 = "" And strTmpHeight2 = "" Then
                                 If (strTmpWidth <> "" Or strTmpHeight <> "") AndAlso IO.File.Exists(RepSource & strFilename) Then
-                                    MyTumpImage = New Bitmap(RepSource & strFilename)
+                                    MyTumpImage = New Bitmap((RepSource & strFilename).Replace("\", IO.Path.DirectorySeparatorChar))
                                     strTmpWidth2 = MyTumpImage.Size.Width
                                     strTmpHeight2 = MyTumpImage.Size.Height
                                 End If
@@ -327,11 +327,11 @@ Partial Public Class frmMain
 
                         ' Both folder boxes are set from the gallery file's location and end with
                         ' "\", which is what the path joins in Button_Edit_Click expect.
-                        RepSource = FileName.Substring(0, FileName.LastIndexOf("\") + 1) & FolderName & "\images\"
+                        RepSource = FileName.Substring(0, FileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1) & FolderName & "\images\"
                         'Set file path (used on some of next calculations)
                         If Me.TextBox_RepSource.Text <> RepSource Then
                             Me.TextBox_RepSource.Text = RepSource
-                            Me.TextBox_RepDest.Text = FileName.Substring(0, FileName.LastIndexOf("\") + 1)
+                            Me.TextBox_RepDest.Text = FileName.Substring(0, FileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                         End If
                         'Set Date of file
                         Dim finfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(RepSource & strFilename)

@@ -44,13 +44,13 @@ Public Class frmSelectImages
                 Dim thumb As Bitmap = Nothing
                 Dim g As Graphics = Nothing
                 Try
-                    bm = New Bitmap(ImageFile)
+                    bm = New Bitmap(ImageFile.Replace("\", IO.Path.DirectorySeparatorChar))
                     thumb = New Bitmap(75, 75)
                     g = Graphics.FromImage(thumb)
                     g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
                     g.DrawImage(bm, New Rectangle(0, 0, 15, 15), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
-                    Dim sPictureName As String = ImageFile.Substring(ImageFile.LastIndexOf("\") + 1)
-                    ImageList1.Images.Add(bm)
+                    Dim sPictureName As String = ImageFile.Substring(ImageFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
+                    ImageList1.Images.Add(New Bitmap(bm, ImageList1.ImageSize))
                     ' The image index t must match the order in which images enter ImageList1, so
                     ' t only grows after a successful Add.
                     ListView_Image.Items.Add(sPictureName, t)
@@ -108,7 +108,7 @@ Public Class frmSelectImages
                     lineitem.SubItems.Add("") 'Description
                     ' The path is the folder text followed directly by the file name, so the
                     ' folder text must end with a path separator.
-                    Dim bm As New Bitmap(frmMain.TextBox_RepSource.Text & ListView_Image.Items.Item(t).Text)
+                    Dim bm As New Bitmap((frmMain.TextBox_RepSource.Text & ListView_Image.Items.Item(t).Text).Replace("\", IO.Path.DirectorySeparatorChar))
                     lineitem.SubItems.Add(bm.Size.Width.ToString)  'Largeur
                     lineitem.SubItems.Add(bm.Size.Height.ToString)  'Hauteur
                     Dim fi As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(frmMain.TextBox_RepSource.Text & "" & ListView_Image.Items.Item(t).Text)

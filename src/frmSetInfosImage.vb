@@ -252,7 +252,7 @@ Public Class frmSetInfosImage
                 ' needs a trailing separator for this concatenation to form a valid path.
                 FinalImagePath = frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(7).Text & _
                                  frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).Text
-                Dim bitSrc As Bitmap = New Bitmap(FinalImagePath)
+                Dim bitSrc As Bitmap = New Bitmap(FinalImagePath.Replace("\", IO.Path.DirectorySeparatorChar))
 
                 Dim nWidthOriginal As Integer = bitSrc.Size.Width
                 Dim nHeightOriginal As Integer = bitSrc.Size.Height

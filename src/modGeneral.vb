@@ -263,10 +263,10 @@ Module modGeneral
             ' This must be a valid index in ComboBox_Size, because GetRegistryConfig assigns it
             ' directly.
             cRegistry.WriteRegistryKeyValue(Registry.CurrentUser, "SOFTWARE\Photo Gallery Generator", "ImageSizeIndex", "1", RegistryValueKind.String)
-            ' H pairs ImageSize with the height box, so this default restores 6000 as the height.
+            ' H pairs ImageSize with the height box, so this default restores 600 as the height.
             cRegistry.WriteRegistryKeyValue(Registry.CurrentUser, "SOFTWARE\Photo Gallery Generator", "SizeSet", "H", RegistryValueKind.String)
             cRegistry.WriteRegistryKeyValue(Registry.CurrentUser, "SOFTWARE\Photo Gallery Generator", "SetVSize", "1", RegistryValueKind.String)
-            cRegistry.WriteRegistryKeyValue(Registry.CurrentUser, "SOFTWARE\Photo Gallery Generator", "ImageSize", "6000", RegistryValueKind.String)
+            cRegistry.WriteRegistryKeyValue(Registry.CurrentUser, "SOFTWARE\Photo Gallery Generator", "ImageSize", "600", RegistryValueKind.String)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & System.Environment.NewLine & " (CreateIniFile)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -13,6 +13,13 @@ Public Class AppFixture
     Public FirstBootAtWarning As String
 
     Public Sub New()
+        ' The stand-ins of stubs/ are on PATH, as the README's start command puts them.
+        Dim sStubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs"))
+        Environment.SetEnvironmentVariable("PATH", sStubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        ' The test runner's domain has no trailing separator on its base folder, which the program's
+        ' own start has (Mono only).
+        Dim oSetup As AppDomainSetup = GetType(AppDomain).GetProperty("SetupInformationNoCopy", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(AppDomain.CurrentDomain)
+        If Not oSetup.ApplicationBase.EndsWith("/") Then oSetup.ApplicationBase &= "/"
         Registry.CurrentUser.DeleteSubKeyTree(RegKey, False)
         UI.OnTick = Sub()
                         If Application.OpenForms.Cast(Of Form).Contains(Forms.frmWarning) AndAlso Forms.frmWarning.Visible Then

@@ -32,4 +32,14 @@ Friend Module Forms
             Return PhotoGalleryGenerator.My.MyProject.Forms.frmSetInfosList
         End Get
     End Property
+    Public ReadOnly Property frmSelectImages As frmSelectImages
+        Get
+            Return PhotoGalleryGenerator.My.MyProject.Forms.frmSelectImages
+        End Get
+    End Property
+    Public ReadOnly Property frmLayout As frmLayout
+        Get
+            Return PhotoGalleryGenerator.My.MyProject.Forms.frmLayout
+        End Get
+    End Property
 End Module

@@ -27,3 +27,38 @@ Friend Module Pictures
         oItem.SubItems.Add(sFolder)
     End Sub
 End Module
+
+''' <summary>What a user does in the main window: folders typed, pictures loaded.</summary>
+Friend Module User
+    ''' <summary>Types a folder as a user does, without its separator, and leaves the box.</summary>
+    Public Sub TypeFolders(ByVal sSource As String, Optional ByVal sDest As String = Nothing)
+        Forms.frmMain.TextBox_RepSource.Text = sSource.TrimEnd("/"c)
+        UI.Handler(Forms.frmMain, "TextBox_RepSource_LostFocus")
+        If sDest Is Nothing Then Exit Sub
+        Forms.frmMain.TextBox_RepDest.Text = sDest.TrimEnd("/"c)
+        UI.Handler(Forms.frmMain, "TextBox_RepDest_LostFocus")
+    End Sub
+
+    ''' <summary>A source folder of pictures of different sizes, one portrait, and the main list loaded from it.</summary>
+    Public Function LoadPhotos() As String
+        Dim sFolder As String = NewFolder()
+        MakeJpeg(sFolder, "land.jpg", 1600, 1200)
+        MakeJpeg(sFolder, "port.jpg", 600, 900)
+        MakeJpeg(sFolder, "wide.jpg", 1000, 500)
+        File.SetLastWriteTime(sFolder & "land.jpg", New Date(2020, 5, 6, 7, 8, 0))
+        UI.Run(Sub()
+                   Forms.frmMain.ListView_Image.Items.Clear()
+                   TypeFolders(sFolder)
+                   Forms.frmMain.Button_LoadImage.PerformClick()
+               End Sub)
+        Return sFolder
+    End Function
+
+    Public Function Cells(ByVal iRow As Integer) As String()
+        Return UI.GetValue(Function() Forms.frmMain.ListView_Image.Items(iRow).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray)
+    End Function
+
+    Public Function Names() As String()
+        Return UI.GetValue(Function() Forms.frmMain.ListView_Image.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray)
+    End Function
+End Module

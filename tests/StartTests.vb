@@ -22,6 +22,7 @@ Public Class StartTests
                    Assert.True(Forms.frmMain.Visible)
                    Assert.StartsWith("Générateur de galerie d'images", Forms.frmMain.Text)
                    Assert.Equal("Nom de la galerie:", Forms.frmMain.Label_Name.Text)
+                   Assert.Equal({"800", "600"}, {Forms.frmMain.TextBox_ImageSizeWidth.Text, Forms.frmMain.TextBox_ImageSizeHeight.Text})
                End Sub)
         Assert.Empty(UI.Messages)
     End Sub

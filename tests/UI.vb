@@ -56,6 +56,20 @@ Friend NotInheritable Class UI
         oForm.GetType().GetMethod(sName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oForm, New Object() {oForm, If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>Answers the next file or folder dialog (Mono's own form) with a path, then its accept button.</summary>
+    Public Shared Sub AnswerDialog(Optional ByVal sPath As String = Nothing)
+        OnTick = Sub()
+                     Dim oDialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible)
+                     If oDialog Is Nothing Then Exit Sub
+                     OnTick = Nothing
+                     If sPath IsNot Nothing Then
+                         Dim oLabel As Label = oDialog.Controls.OfType(Of Label).First(Function(l) l.Text = "File name:")
+                         oDialog.Controls.OfType(Of ComboBox).OrderBy(Function(c) Math.Abs(c.Top - oLabel.Top)).First.Text = sPath
+                     End If
+                     oDialog.Controls.OfType(Of Button).First(Function(b) {"Open", "Save", "OK"}.Contains(b.Text)).PerformClick()
+                 End Sub
+    End Sub
+
     Private Shared Sub oTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles oTimer.Tick
         For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList
             If oForm.GetType.Name = "MessageBoxForm" AndAlso oForm.Visible Then
