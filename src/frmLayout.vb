@@ -93,7 +93,7 @@ Public Class frmLayout
             For Each _Source As String In sSourceFilesArray
                 ' TextBox_RepDest ends with "\" because the focus and browse handlers add it, so
                 ' the file name is appended directly.
-                sRepDestFile = Me.TextBox_RepDest.Text & _Source.Substring(_Source.LastIndexOf("\") + 1)
+                sRepDestFile = Me.TextBox_RepDest.Text & _Source.Substring(_Source.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
 
                 ' sMaj holds the first answer. "" means ask, "y" copies every later file without
                 ' asking, and "n" skips every later file that exists with a different date.
@@ -685,11 +685,10 @@ Public Class frmLayout
                         ' The leading space keeps " repeat" from matching inside "no-repeat".
                         If vbInStr(1, sLine.ToLower.Trim, " repeat") > 0 Then CheckBox_Repeat.Checked = True
                         If vbInStr(1, sLine.ToLower.Trim, "no-repeat") > 0 Then CheckBox_Repeat.Checked = False
-                        ' Center, top and fixed are only ever set to True here, never cleared; a
-                        ' missing word leaves the value set by RAZ.
-                        If vbInStr(1, sLine.ToLower.Trim, " center") > 0 Then CheckBox_Center.Checked = True
-                        If vbInStr(1, sLine.ToLower.Trim, " top") > 0 Then CheckBox_Top.Checked = True
-                        If vbInStr(1, sLine.ToLower.Trim, " fixed") > 0 Then CheckBox_Fixed.Checked = True
+                        ' Center, top and fixed are checked only when their word is on the line.
+                        CheckBox_Center.Checked = vbInStr(1, sLine.ToLower.Trim, " center") > 0
+                        CheckBox_Top.Checked = vbInStr(1, sLine.ToLower.Trim, " top") > 0
+                        CheckBox_Fixed.Checked = vbInStr(1, sLine.ToLower.Trim, " fixed") > 0
                         ' vbInStr positions are 1-based. "url('" is 5 characters, so +5 points at
                         ' the first character of the file name. Example: in "body { background:
                         ' #FFFFFF url('bg.jpg') repeat; }" the name runs up to the "')" found
@@ -803,7 +802,7 @@ Public Class frmLayout
                             PictureBox_TitleColor.BackColor = ColorTranslator.FromHtml("#" & Me.TextBox_TitleColor.Text)
                         End If
                     ElseIf vbInStr(1, sLine, "/* Flag:Bold */") > 0 Then
-                        If vbInStr(1, sLine.ToLower, "bold") > 0 Then
+                        If vbInStr(1, sLine.ToLower, "bold;") > 0 Then
                             CheckBox_Bold.Checked = True
                         Else
                             CheckBox_Bold.Checked = False
@@ -880,7 +879,7 @@ Public Class frmLayout
                                 Try
                                     'Création de l'image interne
                                     TextBox_BackGroundImage.Text = TextBox_RepDest.Text & "xml_background.jpg"
-                                    MyPictureBox.Image.Save(TextBox_BackGroundImage.Text, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                    MyPictureBox.Image.Save(TextBox_BackGroundImage.Text.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
                                 Catch ex As Exception
                                     Throw New Exception(ex.Message)
                                 Finally
@@ -888,11 +887,11 @@ Public Class frmLayout
                                     ' or not the save worked.
                                     If Not MyPictureBox Is Nothing Then MyPictureBox.Dispose()
                                 End Try
-                                sRepBackground = " url('" & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1) & "')"
+                                sRepBackground = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
                             Else
-                                sRepBackground = " url('" & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1) & "')"
+                                sRepBackground = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
                                 'Copie de l'image dans le dossier de la galerie
-                                sRepBackgroundDest = sPath & Me.TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1)
+                                sRepBackgroundDest = sPath & IO.Path.GetFileName(Me.TextBox_BackGroundImage.Text)
                                 ' A file of the same name already in the gallery folder is kept,
                                 ' not replaced.
                                 If Not File.Exists(sRepBackgroundDest) Then
@@ -948,7 +947,7 @@ Public Class frmLayout
                     ElseIf vbInStr(1, sLine, "<!-- Flag:ShowLarge -->") > 0 Then
                         If TextBox_ShowLargeImage.Text <> "" Then
                             sNewLine(sNewLine.GetUpperBound(0)) = vbTab & vbTab & "  <a class=" & Chr(34) & "link" & Chr(34) & " id=" & Chr(34) & "ToggleThumbnailsLink" & Chr(34) & _
-                            " onclick='ToggleThumbnailPanel();'>" & TextBox_ShowLargeImage.Text & "</a> <!-- Flag:ShowLarge -->"
+                            " onclick='ToggleThumbnailPanel();'>" & ConvertCode(TextBox_ShowLargeImage.Text, True) & "</a> <!-- Flag:ShowLarge -->"
                         End If
                     Else
                         sNewLine(sNewLine.GetUpperBound(0)) = sLine
@@ -1145,7 +1144,7 @@ Public Class frmLayout
                     Dim sRepDestFile As String
                     Dim sMaj As String = ""
                     For Each _Source As String In sSourceFilesArray
-                        sRepDestFile = sRepDest & _Source.Substring(_Source.LastIndexOf("\") + 1)
+                        sRepDestFile = sRepDest & _Source.Substring(_Source.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                         File.Copy(_Source, sRepDestFile, True)
                     Next
                     Return True

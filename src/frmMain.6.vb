@@ -229,7 +229,7 @@ Partial Public Class frmMain
             ' separator. "C:\out" plus "name.xml" would give "C:\outname.xml".
             If System.IO.File.Exists(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml") Then
                 ' si le fichier de la galerie existe alors on l'ouvre.
-                System.Diagnostics.Process.Start("iexplore.exe", TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml")
+                System.Diagnostics.Process.Start("iexplore.exe", (TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml").Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sMsg = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsbBox#13")
                 If sMsg = "" Then

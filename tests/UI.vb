@@ -70,6 +70,32 @@ Friend NotInheritable Class UI
                  End Sub
     End Sub
 
+    ''' <summary>Opens a modal window of the program, runs the body in it once it shows, then closes it.</summary>
+    Public Shared Sub InModal(ByVal oForm As Form, ByVal oOpen As Action, ByVal oBody As Action)
+        Dim oError As Exception = Nothing
+        Dim iQuietTicks As Integer = 0
+        Run(Sub()
+                OnTick = Sub()
+                             ' The window runs the body once it has shown for a few ticks with no message box over it.
+                             iQuietTicks = If(oForm.Visible AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm"), iQuietTicks + 1, 0)
+                             If iQuietTicks < 3 Then Exit Sub
+                             OnTick = Nothing
+                             ' Posted, not run in the tick, so that the timer still answers the dialogs the body opens.
+                             oForm.BeginInvoke(New Action(Sub()
+                                                              Try
+                                                                  oBody()
+                                                              Catch ex As Exception
+                                                                  oError = ex
+                                                              Finally
+                                                                  oForm.Close()
+                                                              End Try
+                                                          End Sub))
+                         End Sub
+                oOpen()
+            End Sub)
+        If oError IsNot Nothing Then Throw New Exception(oError.ToString, oError)
+    End Sub
+
     Private Shared Sub oTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles oTimer.Tick
         For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList
             If oForm.GetType.Name = "MessageBoxForm" AndAlso oForm.Visible Then
