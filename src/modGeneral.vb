@@ -39,7 +39,7 @@ Module modGeneral
 
 #Region "Traduction"
     '-----------------------------------------------------------------------------------------------
-    Sub Language()
+    Sub Language(Optional ByVal oForm As Form = Nothing)
         ' Any exception ends the whole pass, for example a ListView with fewer than seven columns.
         ' Forms before the failing line are already translated, while forms after it keep their
         ' previous captions.
