@@ -398,18 +398,18 @@ Public Class frmLayout
                 ' as FF0000.
                 Dim sCode As Integer = Convert.ToInt32(monCodeCouleur.ToArgb())
 
-                ' The four picker buttons share this handler. The clicked button holds the focus,
-                ' which tells which colour to set.
-                If Me.Button_GetColorBack.Focused = True Then
+                ' The four picker buttons share this handler. The clicked button (sender) tells
+                ' which colour to set.
+                If sender Is Me.Button_GetColorBack Then
                     Me.PictureBox_BackColor.BackColor = MyColorDialog1.Color
                     Me.TextBox_BackColor.Text = vbRight(Hex(sCode), 6)
-                ElseIf Me.Button_GetColorFont.Focused = True Then
+                ElseIf sender Is Me.Button_GetColorFont Then
                     Me.PictureBox_FontColor.BackColor = MyColorDialog1.Color
                     Me.TextBox_FontColor.Text = vbRight(Hex(sCode), 6)
-                ElseIf Me.Button_GetLinkColor.Focused = True Then
+                ElseIf sender Is Me.Button_GetLinkColor Then
                     Me.PictureBox_LinkColor.BackColor = MyColorDialog1.Color
                     Me.TextBox_LinkColor.Text = vbRight(Hex(sCode), 6)
-                ElseIf Me.Button_GetTitleColor.Focused = True Then
+                ElseIf sender Is Me.Button_GetTitleColor Then
                     Me.PictureBox_TitleColor.BackColor = MyColorDialog1.Color
                     Me.TextBox_TitleColor.Text = vbRight(Hex(sCode), 6)
                 End If

@@ -31,7 +31,7 @@ Partial Public Class frmMain
 
 
             'on liste les fichiers jpg disponible dans le répertoire source
-            Dim jpgFileEntries As String() = Directory.GetFiles(TextBox_RepSource.Text, "*.jpg", SearchOption.TopDirectoryOnly)
+            Dim jpgFileEntries As String() = Directory.GetFiles(TextBox_RepSource.Text, "*.*", SearchOption.TopDirectoryOnly).Where(Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).ToArray()
 
 
             ProgressBar1.Value = 0

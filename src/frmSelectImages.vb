@@ -26,7 +26,7 @@ Public Class frmSelectImages
             Me.Button_AddImages.Enabled = False
             Me.ImageList1.Images.Clear()
             Dim myImgList As ImageList = New ImageList
-            Dim ImagesFileList() As String = System.IO.Directory.GetFiles(frmMain.TextBox_RepSource.Text, "*.jpg")
+            Dim ImagesFileList() As String = System.IO.Directory.GetFiles(frmMain.TextBox_RepSource.Text, "*.*").Where(Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).ToArray()
             Me.ProgressBar1.Value = 0
             ' One step per file: 12 files give an upper bound of 11 and a Maximum of 12. An empty
             ' folder gives -1 + 1 = 0 and the loop does nothing.

@@ -83,6 +83,24 @@ Public Class LayoutTests
     End Sub
 
     <Fact>
+    Public Sub EachColourButtonSetsItsOwnColourFromTheDialog()
+        InLayout(NewFolder(), Sub()
+                                  With Forms.frmLayout
+                                      Dim oButtons As Button() = {.Button_GetColorBack, .Button_GetColorFont, .Button_GetLinkColor, .Button_GetTitleColor}
+                                      Dim sColours As String() = {"FFFFFF", "400000", "0000A0", "800000"}
+                                      For i As Integer = 0 To 3
+                                          ' The dialog opens on black; OK gives black to this button's colour alone.
+                                          UI.AnswerDialog()
+                                          oButtons(i).PerformClick()
+                                          sColours(i) = "000000"
+                                          Assert.Equal(sColours, {.TextBox_BackColor.Text, .TextBox_FontColor.Text, .TextBox_LinkColor.Text, .TextBox_TitleColor.Text})
+                                      Next
+                                      Assert.Equal(Color.Black.ToArgb, .PictureBox_TitleColor.BackColor.ToArgb)
+                                  End With
+                              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ThemeSetsItsColoursAndPictureWhichApplyWrites()
         Dim sDest As String = NewFolder()
         InLayout(sDest, Sub()

@@ -45,12 +45,18 @@ Public Class ListTests
         UI.Messages.Clear()
 
         Dim sFolder As String = LoadPhotos()
-        Assert.Equal({"land.jpg", "port.jpg", "wide.jpg"}, Names().OrderBy(Function(n) n))
+        ' A camera's upper-case extension is listed too, as on Windows.
+        MakeJpeg(sFolder, "zcam.JPG", 40, 30)
+        UI.Run(Sub()
+                   Forms.frmMain.ListView_Image.Items.Clear()
+                   Forms.frmMain.Button_LoadImage.PerformClick()
+               End Sub)
+        Assert.Equal({"land.jpg", "port.jpg", "wide.jpg", "zcam.JPG"}, Names().OrderBy(Function(n) n))
         Dim sLand As String() = Cells(Array.IndexOf(Names(), "land.jpg"))
         Assert.Equal({"land.jpg", "", "", "", "1600", "1200"}, sLand.Take(6))
         Assert.Equal(New Date(2020, 5, 6, 7, 8, 0), CDate(sLand(6)))
         Assert.Equal(sFolder.TrimEnd("/"c) & "\", sLand(7))
-        Assert.Equal("3 images", UI.GetValue(Function() Forms.frmMain.Label_Cnt.Text))
+        Assert.Equal("4 images", UI.GetValue(Function() Forms.frmMain.Label_Cnt.Text))
         Assert.Empty(UI.Messages)
     End Sub
 
@@ -59,6 +65,8 @@ Public Class ListTests
         Dim sFolder As String = NewFolder()
         MakeJpeg(sFolder, "a.jpg", 400, 300)
         MakeJpeg(sFolder, "b.jpg", 300, 400)
+        MakeJpeg(sFolder, "c.JPG", 40, 30)
+        Dim sShown As String() = Nothing
         UI.Run(Sub()
                    Forms.frmMain.ListView_Image.Items.Clear()
                    TypeFolders(sFolder, sFolder)
@@ -66,11 +74,13 @@ Public Class ListTests
                                    Dim f = Forms.frmSelectImages
                                    If Not f.Visible OrElse Not f.Button_AddImages.Enabled Then Exit Sub
                                    UI.OnTick = Nothing
+                                   sShown = f.ListView_Image.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n).ToArray
                                    f.ListView_Image.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "b.jpg").Checked = True
                                    f.Button_AddImages.PerformClick()
                                End Sub
                    Forms.frmMain.Button_LoadSelectedImages.PerformClick()
                End Sub)
+        Assert.Equal({"a.jpg", "b.jpg", "c.JPG"}, sShown)
         Assert.Equal({"b.jpg"}, Names())
         Assert.Equal({"b.jpg", "", "", "", "300", "400"}, Cells(0).Take(6))
         Assert.Equal(sFolder.TrimEnd("/"c) & "\", Cells(0)(7))

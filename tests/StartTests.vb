@@ -18,6 +18,7 @@ Public Class StartTests
         Assert.Equal("0", AppFixture.RegValue("FirtBoot"))
         Assert.Equal("Francais", AppFixture.RegValue("Language"))
         Assert.Equal("1", AppFixture.RegValue("ImageSizeIndex"))
+        Assert.Equal("1.0.0", AppFixture.RegValue("Version"))
         UI.Run(Sub()
                    Assert.True(Forms.frmMain.Visible)
                    Assert.StartsWith("Générateur de galerie d'images", Forms.frmMain.Text)
