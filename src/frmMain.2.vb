@@ -71,8 +71,12 @@ Partial Public Class frmMain
 
             ' Holding Ctrl while clicking Exit saves the settings but keeps the application open.
             ' Otherwise End stops the program at once, so form closing events never run and
-            ' anything not saved by SetRegistryConfig is lost.
-            If (Control.ModifierKeys And Keys.Control) = 0 Then End
+            ' anything not saved by SetRegistryConfig is lost. Owned forms (message boxes under Mono)
+            ' are disposed first, so no finalizer lays out this window once its fonts are gone.
+            If (Control.ModifierKeys And Keys.Control) = 0 Then
+                For Each owned As Form In Me.OwnedForms : owned.Dispose() : Next
+                End
+            End If
 
         Catch ex As Exception
             Dim message As String
