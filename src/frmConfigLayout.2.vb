@@ -124,8 +124,8 @@ Partial Public Class frmConfigLayout
 
 #Region "'Browse' Background image from browserFile"
     Private Sub Button_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Browse.Click
-        ' Static keeps the last chosen file path for later clicks on this form; until a file is
-        ' chosen it starts from the destination folder.
+        ' Static keeps the folder of the last chosen file for later clicks on this form; until a
+        ' file is chosen it starts from the destination folder.
         Static Dir As String = ""
 
         Try
@@ -147,7 +147,7 @@ Partial Public Class frmConfigLayout
 
             If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim FoundFile As String = OpenFileDialog.FileName
-                Dir = FoundFile
+                Dir = System.IO.Path.GetDirectoryName(FoundFile)
                 TextBox_BackGroundImage.Text = FoundFile
             End If
         Catch ex As Exception
@@ -165,14 +165,14 @@ Partial Public Class frmConfigLayout
             ' An empty box is left as typed; an invalid folder reverts to frmMain's value, so the
             ' two boxes only differ while text is empty.
             If TextBox_RepDest.Text <> "" Then
+                ' Paths are kept with a trailing backslash so file names can be appended
+                ' directly, e.g. C:\Photos becomes C:\Photos\. It is added before validation,
+                ' which looks for the files inside the folder.
+                If vbRight(TextBox_RepDest.Text, 1) <> "\" Then
+                    TextBox_RepDest.Text &= "\"
+                End If
+
                 If ValideSourcesFiles(TextBox_RepDest.Text) Then
-
-                    ' Paths are kept with a trailing backslash so file names can be appended
-                    ' directly, e.g. C:\Photos becomes C:\Photos\.
-                    If vbRight(TextBox_RepDest.Text, 1) <> "\" Then
-                        TextBox_RepDest.Text &= "\"
-                    End If
-
                     ' frmMain's path is what Open and Set read and write, so it is updated only
                     ' after validation passes.
                     frmMain.TextBox_RepDest.Text = TextBox_RepDest.Text

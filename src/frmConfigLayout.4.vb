@@ -748,6 +748,7 @@ Partial Public Class frmConfigLayout
                     CheckBox_Repeat.Checked = True
                     CheckBox_Center.Checked = True
                     CheckBox_Top.Checked = True
+                    CheckBox_Fixed.Checked = True
                     MyPictureBox = frmBackImages.PictureBox_Heart
                     ' "#4D77A9" is red 77, green 119, blue 169.
                     PictureBox_BackColor.BackColor = ColorTranslator.FromHtml("#4D77A9")

@@ -99,7 +99,9 @@ Partial Public Class frmConfigLayout
                         ifin = vbInStr(ideb, sTampon, Chr(34)) 'Chr(34) = "
                         TextBox_Next.Text = Me.ConvertCode((vbMid(sTampon, ideb, ifin - ideb)), False)
                     ElseIf vbInStr(1, sTampon, "<!-- Flag:Wait -->") > 0 Then
-                        ideb = vbInStr(1, sTampon, ">") + 1
+                        ' The text starts after the ">" that closes the span, since the flag
+                        ' comment before it has a ">" of its own.
+                        ideb = vbInStr(vbInStr(1, sTampon, "<span"), sTampon, ">") + 1
                         ifin = vbInStr(ideb, sTampon, "<")
                         TextBox_Loading.Text = Me.ConvertCode((vbMid(sTampon, ideb, ifin - ideb)), False)
                     End If

@@ -33,10 +33,11 @@ Partial Public Class frmConfigLayout
         sSr = New System.IO.StreamReader(sFile, System.Text.Encoding.Default)
         Do While sSr.Peek() >= 0
           ts = sSr.ReadLine
-          ' The array grows only once slot 0 holds text. After that, each line read gets its own
-          ' new slot at the upper bound. Blank lines at the very top of the file all share slot 0,
-          ' and only the last one read is kept there.
-          If Lines(0) <> "" Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          ' The array grows once slot 0 is set, so each line read, blank ones included, gets its
+          ' own slot at the upper bound. The slot starts as the line read, so a flagged line whose
+          ' text box is empty is kept as it was, flag included.
+          If Lines(0) IsNot Nothing Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          Lines(Lines.GetUpperBound(0)) = ts
           If vbInStr(1, ts, "<!-- Flag:Background -->") > 0 Then
             '-- backgroundcolor, backgroundimage, backgroundrepeat, backgroundattachment, backgroundposition --
             Dim sBgImg As String = ""
@@ -49,7 +50,7 @@ Partial Public Class frmConfigLayout
               ' run takes the copy branch below.
               If vbLeft(TextBox_BackGroundImage.Text, 1) = "#" Then
                 Try
-                  TextBox_BackGroundImage.Text = TextBox_RepDest.Text & "xml_background.jpg"
+                  TextBox_BackGroundImage.Text = sPath & "xml_background.jpg"
                   MyPictureBox.Image.Save(TextBox_BackGroundImage.Text, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Catch ex As Exception
                   Throw New Exception(ex.Message)
@@ -145,10 +146,12 @@ Partial Public Class frmConfigLayout
         sSr = New System.IO.StreamReader(sFile, System.Text.Encoding.Default)
         Do While sSr.Peek() >= 0
           ts = sSr.ReadLine
-          If Lines(0) <> "" Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          If Lines(0) IsNot Nothing Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          Lines(Lines.GetUpperBound(0)) = ts
           If vbInStr(1, ts, "// Flag:Wait") > 0 Then
-            ' The loading text is placed between double quotes in the script as typed.
-            If TextBox_Loading.Text <> "" Then Lines(Lines.GetUpperBound(0)) = "  title.innerHTML =""" & TextBox_Loading.Text & """; // Flag:Wait"
+            ' The loading text is placed between double quotes in the script, with its backslashes
+            ' and double quotes escaped.
+            If TextBox_Loading.Text <> "" Then Lines(Lines.GetUpperBound(0)) = "  title.innerHTML =""" & ConvertCode(TextBox_Loading.Text, True).Replace("\", "\\").Replace("""", "\""") & """; // Flag:Wait"
           ElseIf vbInStr(1, ts, "// Flag:ShowLarge") > 0 Then
             If TextBox_ShowLargeImage.Text <> "" Then Lines(Lines.GetUpperBound(0)) = "    ToggleThumbnailsLink.innerHTML = """ & ConvertCode(TextBox_ShowLargeImage.Text, True) & """; // Flag:ShowLarge"
           ElseIf vbInStr(1, ts, "// Flag:ShowSmall") > 0 Then
@@ -185,7 +188,8 @@ Partial Public Class frmConfigLayout
         sSr = New System.IO.StreamReader(sFile, System.Text.Encoding.Default)
         Do While sSr.Peek() >= 0
           ts = sSr.ReadLine
-          If Lines(0) <> "" Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          If Lines(0) IsNot Nothing Then ReDim Preserve Lines(Lines.GetUpperBound(0) + 1)
+          Lines(Lines.GetUpperBound(0)) = ts
           If vbInStr(1, ts, "/* Flag:TitleSize */") > 0 Then
             ' The size text is written as typed and followed by "px", so it must hold a plain
             ' number such as "12".
@@ -378,10 +382,11 @@ Partial Public Class frmConfigLayout
   '------------------------------------------------------------------------------
   Private Function ValideSourcesFiles(ByVal sRepDest As String) As Boolean
     Try
-      ' The template files are imported only when the .xml or the .js is missing from the output
-      ' folder.
+      ' The template files are imported when the .xml, the .js or the .css is missing from the
+      ' output folder.
       If System.IO.File.Exists(sRepDest & "xml_gallery.xml") = False _
-      Or System.IO.File.Exists(sRepDest & "xml_gallery.js") = False Then
+      Or System.IO.File.Exists(sRepDest & "xml_gallery.js") = False _
+      Or System.IO.File.Exists(sRepDest & "xml_gallery.css") = False Then
         ' This is the translated prompt. The French text is used when the key is absent. The
         ' second key is appended only when the first one was found.
         Dim DemandePast As String = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsgBox#25")

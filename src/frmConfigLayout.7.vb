@@ -17,13 +17,13 @@ Partial Public Class frmConfigLayout
         Try
             ' Must keep the same length and order as aDecoded, since entries are matched by index.
             ' Both hold 62 entries.
-            aEncoded = New String() {"Ã¿", "Ã?", "Ã ", "Ã" & ChrW(&H81), "Ã¡", "Ã?", "Ã¢", "Ã?", "Ã£", "Ã?", _
-                                     "Ã¤", "Ã?", "Ã¥", "Ã?", "Ã¦", "Ã?", "Ã§", "Ã?", "Ã¨", "Ã?", _
-                                     "Ã©", "Ã?", "Ãª", "Ã?", "Ã«", "Ã?", "Ã¬", "Ã" & ChrW(&H8D), "Ã" & ChrW(&HAD), "Ã?", _
-                                     "Ã®", "Ã" & ChrW(&H8F), "Ã¯", "Ã" & ChrW(&H90), "Ã°", "Ã'", "Ã±", "Ã'", "Ã²", "Ã""", _
-                                     "Ã³", "Ã""", "Ã´", "Ã?", "Ãµ", "Ã?", "Ã?", "Ã¸", "Ã?", "Ã¹", _
-                                     "Ã?", "Ãº", "Ã?", "Ã»", "Ã?", "Ã¼", "Ã" & ChrW(&H9D), "Ã½", "Ã?", "Ã¾", _
-                                     "Ã?", "Ã¶"}
+            aEncoded = New String() {"Ã¿", "Ã€", "Ã" & ChrW(&HA0), "Ã" & ChrW(&H81), "Ã¡", "Ã‚", "Ã¢", "Ãƒ", "Ã£", "Ã„", _
+                                     "Ã¤", "Ã…", "Ã¥", "Ã†", "Ã¦", "Ã‡", "Ã§", "Ãˆ", "Ã¨", "Ã‰", _
+                                     "Ã©", "ÃŠ", "Ãª", "Ã‹", "Ã«", "ÃŒ", "Ã¬", "Ã" & ChrW(&H8D), "Ã" & ChrW(&HAD), "ÃŽ", _
+                                     "Ã®", "Ã" & ChrW(&H8F), "Ã¯", "Ã" & ChrW(&H90), "Ã°", "Ã‘", "Ã±", "Ã’", "Ã²", "Ã" & ChrW(&H201C), _
+                                     "Ã³", "Ã" & ChrW(&H201D), "Ã´", "Ã•", "Ãµ", "Ã–", "Ã˜", "Ã¸", "Ã™", "Ã¹", _
+                                     "Ãš", "Ãº", "Ã›", "Ã»", "Ãœ", "Ã¼", "Ã" & ChrW(&H9D), "Ã½", "Ãž", "Ã¾", _
+                                     "ÃŸ", "Ã¶"}
             aDecoded = New String() {"ÿ", "À", "à", "Á", "á", "Â", "â", "Ã", "ã", "Ä", _
                                      "ä", "Å", "å", "Æ", "æ", "Ç", "ç", "È", "è", "É", _
                                      "é", "Ê", "ê", "Ë", "ë", "Ì", "ì", "Í", "í", "Î", _
@@ -38,8 +38,11 @@ Partial Public Class frmConfigLayout
                     sResult = sResult.Replace(aEncoded(i), aDecoded(i))
                 Next
             Else
+                ' "Ã" (index 7) leads every encoded pair, so it is encoded first and skipped in the
+                ' loop; encoding it later would encode the pairs already written a second time.
+                sResult = sResult.Replace(aDecoded(7), aEncoded(7))
                 For j = 0 To aDecoded.Length - 1
-                    sResult = sResult.Replace(aDecoded(j), aEncoded(j))
+                    If j <> 7 Then sResult = sResult.Replace(aDecoded(j), aEncoded(j))
                 Next
             End If
         Catch ex As Exception

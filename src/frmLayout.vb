@@ -173,8 +173,8 @@ Public Class frmLayout
     Private Sub Button_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Browse.Click
         'Choix de l'image de fond
         Try
-            ' Static keeps the last chosen path between clicks, starting from the main form's
-            ' destination folder. After a pick it holds the file's full path, not its folder.
+            ' Static keeps the last chosen folder between clicks, starting from the main form's
+            ' destination folder. After a pick it holds the folder of the chosen file.
             Static sRepImages As String = ""
             If sRepImages = "" Then
                 sRepImages = frmMain.TextBox_RepDest.Text
@@ -189,7 +189,7 @@ Public Class frmLayout
             openFileDialog.RestoreDirectory = True
             If openFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim contents As String = openFileDialog.FileName
-                sRepImages = contents
+                sRepImages = IO.Path.GetDirectoryName(contents)
                 TextBox_BackGroundImage.Text = contents
             End If
         Catch ex As Exception
@@ -208,16 +208,16 @@ Public Class frmLayout
         Try
             'Contrôle du répertoire saisi
             If Me.TextBox_RepDest.Text <> "" Then
+                'En cas de perte du focus du textebox,
+                'Création et contrôle du dossier de gallery
+                If vbRight(Me.TextBox_RepDest.Text, 1) <> "\" Then
+                    ' The trailing "\" is needed because file names are appended directly to
+                    ' this path, so it is added before validation looks for them.
+                    Me.TextBox_RepDest.Text = Me.TextBox_RepDest.Text & "\"
+                End If
                 ' Validation may copy the default files into the typed folder. If the user
                 ' refuses, the box reverts to the main form's folder.
                 If ValideSourcesFiles(Me.TextBox_RepDest.Text) = True Then
-                    'En cas de perte du focus du textebox,
-                    'Création et contrôle du dossier de gallery
-                    If vbRight(Me.TextBox_RepDest.Text, 1) <> "\" Then
-                        ' The trailing "\" is needed because file names are appended directly to
-                        ' this path.
-                        Me.TextBox_RepDest.Text = Me.TextBox_RepDest.Text & "\"
-                    End If
                     ' Keeps the main form's destination in step with this one.
                     frmMain.TextBox_RepDest.Text = TextBox_RepDest.Text
                 Else
@@ -720,9 +720,10 @@ Public Class frmLayout
                         iPosFin = vbInStr(iPosDeb, sLine, Chr(34))
                         TextBox_Next.Text = ConvertCode(vbMid(sLine, iPosDeb, iPosFin - iPosDeb), False)
                     ElseIf vbInStr(1, sLine, "<!-- Flag:Wait -->") > 0 Then
-                        ' Takes the text between the first ">" on the line and the following "<",
-                        ' which is the content of the span written by WriteFilesInfosFlag.
-                        iPosDeb = vbInStr(1, sLine, ">") + 1
+                        ' Takes the text between the ">" that closes the span and the following
+                        ' "<", whether the flag comment comes after the span (as
+                        ' WriteFilesInfosFlag writes it) or before it.
+                        iPosDeb = vbInStr(vbInStr(1, sLine, "<span"), sLine, ">") + 1
                         iPosFin = vbInStr(iPosDeb, sLine, "<")
                         TextBox_Loading.Text = ConvertCode(vbMid(sLine, iPosDeb, iPosFin - iPosDeb), False)
                     End If
@@ -862,11 +863,11 @@ Public Class frmLayout
                 While oSR.Peek >= 0
                     sLine = oSR.ReadLine()
                     ' Remplacement des flags
-                    If sNewLine(0) <> "" Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    If sNewLine(0) IsNot Nothing Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    sNewLine(sNewLine.GetUpperBound(0)) = sLine
                     ' Each rebuilt flagged line ends with its flag comment again, so
                     ' ReadFilesInfosFlag and the next apply can still find it. A flagged line
-                    ' whose text box is empty leaves its slot unset, and an empty line is written
-                    ' in its place.
+                    ' whose text box is empty keeps the line read, flag included.
                     If vbInStr(1, sLine, "<!-- Flag:Background -->") > 0 Then
                         sRepBackground = ""
                         sNoRepeat = ""
@@ -878,7 +879,7 @@ Public Class frmLayout
                                 ' Fichier image interne
                                 Try
                                     'Création de l'image interne
-                                    TextBox_BackGroundImage.Text = TextBox_RepDest.Text & "xml_background.jpg"
+                                    TextBox_BackGroundImage.Text = sPath & "xml_background.jpg"
                                     MyPictureBox.Image.Save(TextBox_BackGroundImage.Text.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
                                 Catch ex As Exception
                                     Throw New Exception(ex.Message)
@@ -995,10 +996,11 @@ Public Class frmLayout
                 While oSR.Peek >= 0
                     sLine = oSR.ReadLine()
                     ' Remplacement des flags
-                    If sNewLine(0) <> "" Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    If sNewLine(0) IsNot Nothing Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    sNewLine(sNewLine.GetUpperBound(0)) = sLine
                     If vbInStr(1, sLine, "// Flag:Wait") > 0 Then
                         If TextBox_Loading.Text <> "" Then
-                            sNewLine(sNewLine.GetUpperBound(0)) = "  title.innerHTML =" & Chr(34) & TextBox_Loading.Text & Chr(34) & "; // Flag:Wait"
+                            sNewLine(sNewLine.GetUpperBound(0)) = "  title.innerHTML =" & Chr(34) & ConvertCode(TextBox_Loading.Text, True).Replace("\", "\\").Replace(Chr(34), "\" & Chr(34)) & Chr(34) & "; // Flag:Wait"
                         End If
                     ElseIf vbInStr(1, sLine, "// Flag:ShowLarge") > 0 Then
                         If TextBox_ShowLargeImage.Text <> "" Then
@@ -1049,7 +1051,8 @@ Public Class frmLayout
                 While oSR.Peek >= 0
                     sLine = oSR.ReadLine()
                     ' Remplacement des flags
-                    If sNewLine(0) <> "" Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    If sNewLine(0) IsNot Nothing Then ReDim Preserve sNewLine(sNewLine.GetUpperBound(0) + 1)
+                    sNewLine(sNewLine.GetUpperBound(0)) = sLine
                     If vbInStr(1, sLine, "/* Flag:FontColor */") > 0 Then
                         If TextBox_FontColor.Text <> "" Then
                             sNewLine(sNewLine.GetUpperBound(0)) = "  COLOR: #" & TextBox_FontColor.Text & ";    /* Flag:FontColor */"
@@ -1114,13 +1117,13 @@ Public Class frmLayout
     'Out  : 
     '==============================================================================================
     Private Function ValideSourcesFiles(ByVal sRepDest As String) As Boolean
-        ' Returns True when xml_gallery.xml and xml_gallery.js exist in sRepDest. File names are
-        ' appended directly, so sRepDest must end with "\". Otherwise it asks the user; on OK,
-        ' every top-level file of the application's SourcesFiles folder is copied, replacing files
-        ' of the same name. Cancel or any exception returns False. The css file is not checked.
+        ' Returns True when xml_gallery.xml, xml_gallery.js and xml_gallery.css exist in sRepDest.
+        ' File names are appended directly, so sRepDest must end with "\". Otherwise it asks the
+        ' user; on OK, every top-level file of the application's SourcesFiles folder is copied,
+        ' replacing files of the same name. Cancel or any exception returns False.
         Try
             'Contrôle de l'existance des fichier sources
-            If Not File.Exists(sRepDest & "xml_gallery.xml") Or Not File.Exists(sRepDest & "xml_gallery.js") Then
+            If Not File.Exists(sRepDest & "xml_gallery.xml") Or Not File.Exists(sRepDest & "xml_gallery.js") Or Not File.Exists(sRepDest & "xml_gallery.css") Then
                 'Demande de réimportation
                 Dim sMessage As String = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsbBox#25")
                 If sMessage = "" Then
@@ -1174,10 +1177,10 @@ Public Class frmLayout
             ' index the other array with the same i, so the arrays must keep the same length and
             ' order. A mismatch raises an exception here, the message is shown and the text
             ' converted so far is returned.
-            Dim sCodeSrc As String() = {"Ã¿", "Ã?", "Ã ", "Ã" & ChrW(&H81), "Ã¡", "Ã?", "Ã¢", "Ã?", "Ã£", "Ã?", "Ã¤", "Ã?", "Ã¥", "Ã?", "Ã¦", "Ã?", "Ã§", "Ã?", "Ã¨", "Ã?", "Ã©", "Ã?", _
-          "Ãª", "Ã?", "Ã«", "Ã?", "Ã¬", "Ã" & ChrW(&H8D), "Ã" & ChrW(&HAD), "Ã?", "Ã®", "Ã" & ChrW(&H8F), "Ã¯", "Ã" & ChrW(&H90), "Ã°", "Ã'", "Ã±", "Ã'", _
-          "Ã²", "Ã""", "Ã³", "Ã""", "Ã´", "Ã?", "Ãµ", "Ã?", "Ã?", "Ã¸", "Ã?", "Ã¹", "Ã?", "Ãº", "Ã?", _
-          "Ã»", "Ã?", "Ã¼", "Ã" & ChrW(&H9D), "Ã½", "Ã?", "Ã¾", "Ã?", "Ã¶"}
+            Dim sCodeSrc As String() = {"Ã¿", "Ã€", "Ã" & ChrW(&HA0), "Ã" & ChrW(&H81), "Ã¡", "Ã‚", "Ã¢", "Ãƒ", "Ã£", "Ã„", "Ã¤", "Ã…", "Ã¥", "Ã†", "Ã¦", "Ã‡", "Ã§", "Ãˆ", "Ã¨", "Ã‰", "Ã©", "ÃŠ", _
+          "Ãª", "Ã‹", "Ã«", "ÃŒ", "Ã¬", "Ã" & ChrW(&H8D), "Ã" & ChrW(&HAD), "ÃŽ", "Ã®", "Ã" & ChrW(&H8F), "Ã¯", "Ã" & ChrW(&H90), "Ã°", "Ã‘", "Ã±", "Ã’", _
+          "Ã²", "Ã" & ChrW(&H201C), "Ã³", "Ã" & ChrW(&H201D), "Ã´", "Ã•", "Ãµ", "Ã–", "Ã˜", "Ã¸", "Ã™", "Ã¹", "Ãš", "Ãº", "Ã›", _
+          "Ã»", "Ãœ", "Ã¼", "Ã" & ChrW(&H9D), "Ã½", "Ãž", "Ã¾", "ÃŸ", "Ã¶"}
             Dim sCodeDest As String() = {"ÿ", "À", "à", "Á", "á", "Â", "â", "Ã", "ã", "Ä", "ä", "Å", "å", "Æ", "æ", "Ç", "ç", "È", "è", "É", "é", _
           "Ê", "ê", "Ë", "ë", "Ì", "ì", "Í", "í", "Î", "î", "Ï", "ï", "Ð", "ð", "Ñ", "ñ", _
           "Ò", "ò", "Ó", "ó", "Ô", "ô", "Õ", "õ", "Ö", "Ø", "ø", "Ù", "ù", "Ú", "ú", "Û", _
@@ -1191,8 +1194,11 @@ Public Class frmLayout
                     ConvertCode = ConvertCode.Replace(sCodeSrc(i), sCodeDest(i))
                 Next
             Else
+                ' "Ã" (index 7) leads every encoded pair, so it is encoded first and skipped in the
+                ' loop; encoding it later would encode the pairs already written a second time.
+                ConvertCode = ConvertCode.Replace(sCodeDest(7), sCodeSrc(7))
                 For i As Integer = 0 To sCodeDest.Length - 1
-                    ConvertCode = ConvertCode.Replace(sCodeDest(i), sCodeSrc(i))
+                    If i <> 7 Then ConvertCode = ConvertCode.Replace(sCodeDest(i), sCodeSrc(i))
                 Next
             End If
         Catch ex As Exception

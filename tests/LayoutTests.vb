@@ -67,10 +67,14 @@ Public Class LayoutTests
 
                                 .CheckBox_Bold.Checked = False
                                 .TextBox_BackGroundImage.Text = ""
+                                ' An empty box leaves its flagged line as it was, and a blank first line stays.
+                                .TextBox_ShowSmallImage.Text = ""
+                                File.WriteAllText(sDest & "xml_gallery.js", Environment.NewLine & File.ReadAllText(sDest & "xml_gallery.js"))
                                 .Button_Set.PerformClick()
                                 .Button_OpenConfig.PerformClick()
                                 Assert.False(.CheckBox_Bold.Checked)
                                 Assert.Equal("", .TextBox_BackGroundImage.Text)
+                                Assert.Equal("Voir petit", .TextBox_ShowSmallImage.Text)
                             End With
                         End Sub)
         Assert.Single(UI.Messages)
@@ -80,6 +84,7 @@ Public Class LayoutTests
         oXsl.Load(sDest & "xml_gallery.xml")
         Assert.Contains("FONT-WEIGHT: normal; /* Flag:Bold */", File.ReadAllText(sDest & "xml_gallery.css"))
         Assert.Contains("ToggleThumbnailsLink.innerHTML = ""Voir petit""; // Flag:ShowSmall", File.ReadAllText(sDest & "xml_gallery.js"))
+        Assert.Equal("", File.ReadAllLines(sDest & "xml_gallery.js")(0))
     End Sub
 
     <Fact>
@@ -123,10 +128,14 @@ Public Class LayoutTests
         Dim oSaved As Dictionary(Of String, Byte()) = Directory.GetFiles(sSources).ToDictionary(Function(f) f, Function(f) File.ReadAllBytes(f))
         Try
             InLayout(NewFolder(), Sub()
+                                      Forms.frmLayout.ComboBox_Profil.SelectedItem = "Heart"
                                       Forms.frmLayout.TextBox_FontColor.Text = "ABCDEF"
                                       Forms.frmLayout.Button_SetDefaultValue.PerformClick()
                                   End Sub)
             Assert.Contains("COLOR: #ABCDEF;    /* Flag:FontColor */", File.ReadAllText(sSources & "xml_gallery.css"))
+            ' The theme's picture is saved beside the defaults that name it.
+            Assert.Contains("url('xml_background.jpg')", File.ReadAllText(sSources & "xml_gallery.xml"))
+            Assert.True(File.Exists(sSources & "xml_background.jpg"))
             InLayout(NewFolder(), Sub()
                                       Forms.frmLayout.TextBox_FontColor.Text = ""
                                       Forms.frmLayout.Button_GetDefaultValue.PerformClick()
@@ -136,6 +145,7 @@ Public Class LayoutTests
             For Each oFile In oSaved
                 File.WriteAllBytes(oFile.Key, oFile.Value)
             Next
+            File.Delete(sSources & "xml_background.jpg")
         End Try
     End Sub
 
@@ -146,13 +156,33 @@ Public Class LayoutTests
                              Forms.frmLayout.TextBox_TitleColor.Text = "445566"
                              Forms.frmLayout.Button_Set.PerformClick()
                          End Sub)
+        ' The later version writes its wait line with the flag before the span.
+        File.WriteAllLines(sOther & "xml_gallery.xml", File.ReadAllLines(sOther & "xml_gallery.xml").Select(Function(l) If(l.Contains("flag:Wait"), "<!-- Flag:Wait --><span>Attendez</span>", l)))
         InLayout(NewFolder(), Sub()
                                   Assert.Equal("800000", Forms.frmLayout.TextBox_TitleColor.Text)
                                   Forms.frmLayout.TextBox_RepDest.Text = sOther
                                   UI.AnswerDialog()
                                   Forms.frmLayout.Button_Open.PerformClick()
                                   Assert.Equal("445566", Forms.frmLayout.TextBox_TitleColor.Text)
+                                  Assert.Equal("Attendez", Forms.frmLayout.TextBox_Loading.Text)
                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypingAnExistingGalleryWithoutItsSeparatorUsesItsSupportFiles()
+        Dim sParent As String = NewFolder()
+        Dim sGallery As String = sParent & "gal/"
+        Directory.CreateDirectory(sGallery)
+        For Each sFile As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles")
+            File.Copy(sFile, sGallery & Path.GetFileName(sFile))
+        Next
+        InLayout(sGallery, Sub()
+                               Forms.frmLayout.TextBox_RepDest.Text = sParent & "gal"
+                               UI.Handler(Forms.frmLayout, "TextBox_RepDest_LostFocus")
+                               Assert.Equal(sParent & "gal\", Forms.frmMain.TextBox_RepDest.Text)
+                           End Sub)
+        Assert.Empty(UI.Messages)
+        Assert.Equal({"gal"}, Directory.GetFileSystemEntries(sParent).Select(Function(f) Path.GetFileName(f)))
     End Sub
 
     <Fact>
@@ -205,9 +235,9 @@ Public Class LayoutTests
     Public Sub ConvertCodeWritesAccentsAsTheUtf8BytesOfTheStylesheetAndReadsThemBack()
         Dim oConvert As MethodInfo = GetType(frmLayout).GetMethod("ConvertCode", BindingFlags.Instance Or BindingFlags.NonPublic)
         UI.Run(Sub()
-                   Dim sXml As String = CStr(oConvert.Invoke(Forms.frmLayout, New Object() {"Précédent ôté", True}))
-                   Assert.Equal(Text.Encoding.UTF8.GetBytes("Précédent ôté"), Text.Encoding.GetEncoding(1252).GetBytes(sXml))
-                   Assert.Equal("Précédent ôté", oConvert.Invoke(Forms.frmLayout, New Object() {sXml, False}))
+                   Dim sXml As String = CStr(oConvert.Invoke(Forms.frmLayout, New Object() {"Précédent ôté, À bientôt à Málaga", True}))
+                   Assert.Equal(Text.Encoding.UTF8.GetBytes("Précédent ôté, À bientôt à Málaga"), Text.Encoding.GetEncoding(1252).GetBytes(sXml))
+                   Assert.Equal("Précédent ôté, À bientôt à Málaga", oConvert.Invoke(Forms.frmLayout, New Object() {sXml, False}))
                End Sub)
     End Sub
 End Class
