@@ -94,7 +94,9 @@ Partial Public Class frmMain
             If File.Exists(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml") Then
                 Try
                     ' The previous XML index is kept as ".xml.tmp" so the outer Catch can put it
-                    ' back.
+                    ' back. An older backup is removed first because the rename throws if the
+                    ' target name already exists.
+                    If File.Exists(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml.tmp") Then File.Delete(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml.tmp")
                     My.Computer.FileSystem.RenameFile(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml", TextBox_GalleryName.Text & ".xml.tmp")
                     File.Delete(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml")
                 Catch ex As Exception
@@ -114,10 +116,9 @@ Partial Public Class frmMain
             End Try
 
             ProgressBar1.Value += 1
-            ' Stop is honoured only between steps. Exit Try skips both the restore in the outer
-            ' Catch and the cleanup of the .tmp backups, so a stopped run leaves the partial
-            ' gallery beside its backups.
-            If bStopExportProcess Then Exit Try
+            ' Stop is honoured only between steps. It goes through the outer Catch, which puts
+            ' the .tmp backups back in place of the partial gallery, with no error box.
+            If bStopExportProcess Then Throw New OperationCanceledException
 
             ' Each item needs at least eight columns: 1 to 3 feed title, description and date in
             ' the XML, 4 and 5 the size, 6 the file date and 7 the folder.
@@ -133,7 +134,7 @@ Partial Public Class frmMain
                 ' Keeps the trailing backslash; a path without one gives an empty string. Example:
                 ' "C:\Pics\a.jpg" gives "c:\pics\".
                 sDirFilter = sDirDest.Substring(0, sDirDest.LastIndexOf("\") + 1).ToLower
-                sSourcePath = TextBox_RepDest.Text & TextBox_GalleryName.Text
+                sSourcePath = TextBox_RepDest.Text & TextBox_GalleryName.Text & "\"
                 sSourcePath = sSourcePath.ToLower
                 ' When the item's folder lies under the gallery folder being rebuilt, its file has
                 ' already been moved into the .tmp copy, so it is read from
@@ -270,7 +271,7 @@ Partial Public Class frmMain
                 bmpTemp.Dispose()
 
                 ProgressBar1.Value += 1
-                If bStopExportProcess Then Exit Try
+                If bStopExportProcess Then Throw New OperationCanceledException
 
             Next
 
@@ -280,11 +281,11 @@ Partial Public Class frmMain
                 Application.DoEvents()
 
                 ' The index is written beside the gallery folder, not inside it, in the system's
-                ' default ANSI code page.
+                ' default ANSI code page, which its first line declares.
                 ofstr = New FileStream(TextBox_RepDest.Text & TextBox_GalleryName.Text & ".xml", FileMode.Create)
                 sw = New StreamWriter(ofstr, System.Text.Encoding.Default)
 
-                sw.WriteLine("<?xml version=""1.0"" encoding=""ISO-8859-1""?>")
+                sw.WriteLine("<?xml version=""1.0"" encoding=""" & sw.Encoding.WebName & """?>")
                 sw.WriteLine("<!DOCTYPE gallery SYSTEM ""xml_gallery.dtd"">")
                 sw.WriteLine("<?xml-stylesheet type=""text/xsl"" href=""xml_gallery.xml""?>")
                 sw.WriteLine("")
@@ -305,10 +306,10 @@ Partial Public Class frmMain
                 For iFic = 0 To ListView_Image.Items.Count - 1
 
                     sw.WriteLine("<image>")
-                    sw.WriteLine("<filename>" & ListView_Image.Items(iFic).Text & "</filename>")
-                    sw.WriteLine("<title>" & ListView_Image.Items(iFic).SubItems(1).Text & "</title>")
-                    sw.WriteLine("<description>" & ListView_Image.Items(iFic).SubItems(2).Text & "</description>")
-                    sw.WriteLine("<date>" & ListView_Image.Items(iFic).SubItems(3).Text & "</date>")
+                    sw.WriteLine("<filename><![CDATA[" & ListView_Image.Items(iFic).Text & "]]></filename>")
+                    sw.WriteLine("<title><![CDATA[" & ListView_Image.Items(iFic).SubItems(1).Text & "]]></title>")
+                    sw.WriteLine("<description><![CDATA[" & ListView_Image.Items(iFic).SubItems(2).Text & "]]></description>")
+                    sw.WriteLine("<date><![CDATA[" & ListView_Image.Items(iFic).SubItems(3).Text & "]]></date>")
 
                     'Tiré grandeur originalle
                     sFicWidth = ""
@@ -345,7 +346,7 @@ Partial Public Class frmMain
                 sw.WriteLine("</gallery>")
 
                 ProgressBar1.Value += 1
-                If bStopExportProcess Then Exit Try
+                If bStopExportProcess Then Throw New OperationCanceledException
 
 
                 'Ajouter les fichier CSS / XSL
@@ -381,7 +382,7 @@ Partial Public Class frmMain
                     Next
 
                     ProgressBar1.Value += 1
-                    If bStopExportProcess Then Exit Try
+                    If bStopExportProcess Then Throw New OperationCanceledException
 
                 End If
 
@@ -438,7 +439,7 @@ Partial Public Class frmMain
             Catch ex2 As Exception
             End Try
 
-            MessageBox.Show(ex.Message & Environment.NewLine & " (Button_Run_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not bStopExportProcess Then MessageBox.Show(ex.Message & Environment.NewLine & " (Button_Run_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
 

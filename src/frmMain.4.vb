@@ -54,8 +54,8 @@ Partial Public Class frmMain
                 ListviewItem.SubItems.Add("")
 
                 Dim oBitmap As Bitmap = Nothing
-                ' If the file cannot be opened as a bitmap, width and height are not added, so
-                ' that row's date and folder sit at indexes 4 and 5.
+                ' If the file cannot be opened as a bitmap, width and height are left empty, so
+                ' that row's date and folder still sit at indexes 6 and 7.
                 Try
                     oBitmap = New Bitmap(fileName.Replace("\", IO.Path.DirectorySeparatorChar))
                     ListviewItem.SubItems.Add(oBitmap.Size.Width.ToString)
@@ -63,6 +63,8 @@ Partial Public Class frmMain
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message() & System.Environment.NewLine & " (Button_LoadImage_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    ListviewItem.SubItems.Add("")
+                    ListviewItem.SubItems.Add("")
 
                 Finally
                     If Not (oBitmap Is Nothing) Then
@@ -81,7 +83,8 @@ Partial Public Class frmMain
                 Label_Cnt.Text = ListView_Image.Items.Count & " " & vbRight(Label_Cnt.Text, Label_Cnt.Text.Length - vbInStr(1, Label_Cnt.Text, " "))
 
                 ' The check comes after the row is added, so the picture being read when Stop is
-                ' pressed stays in the list.
+                ' pressed stays in the list. DoEvents lets the Stop click be handled.
+                Application.DoEvents()
                 If bStopExportProcess Then
                     Exit For
                 End If

@@ -92,6 +92,7 @@ Partial Public Class frmMain
             frmSetInfosImage.Label_Date.Text = Me.ListView_Image.FocusedItem.SubItems(6).Text
             ' CloneImage becomes the picture box image, so it is not disposed in this method. Only
             ' the full-size MyImage is released in Finally.
+            If frmSetInfosImage.PictureBox_Photo.Image IsNot Nothing Then frmSetInfosImage.PictureBox_Photo.Image.Dispose()
             frmSetInfosImage.PictureBox_Photo.Image = CloneImage
             frmSetInfosImage.TextBox_Titre.Text = Me.ListView_Image.FocusedItem.SubItems(1).Text
             frmSetInfosImage.TextBox_Desc.Text = Me.ListView_Image.FocusedItem.SubItems(2).Text
@@ -322,6 +323,7 @@ Partial Public Class frmMain
                                 End If
                             End If
                         Catch ex As Exception
+                        Finally
                             If Not (MyTumpImage Is Nothing) Then MyTumpImage.Dispose()
                         End Try
 

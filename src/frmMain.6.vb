@@ -400,8 +400,9 @@ Partial Public Class frmMain
                 Exit Function
             End If
 
-            ' Verifier si les dimensions reservées aux images ont été bien spécifiées.
-            If TextBox_ImageSizeWidth.Text = "" Then
+            ' Verifier si les dimensions reservées aux images ont été bien spécifiées. The height
+            ' box is used in height mode, and for portrait pictures when their size is detected.
+            If TextBox_ImageSizeWidth.Text = "" Or (TextBox_ImageSizeHeight.Text = "" And (RadioButton_GetHeight.Checked Or CheckBox_DetectPictureSize.Checked)) Then
                 sMsg = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsbBox#21")
                 If sMsg = "" Then
                     sMsg = "Vous devez indiquer les dimensions!"""
@@ -413,6 +414,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & Environment.NewLine & " (Validation)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Function
         End Try
 
         Validation = True

@@ -11,6 +11,7 @@ Public Class AppFixture
     Public WarningText As String
     Public WarningLanguages As New List(Of String)
     Public FirstBootAtWarning As String
+    Public StartMessages As String()
 
     Public Sub New()
         ' The stand-ins of stubs/ are on PATH, as the README's start command puts them.
@@ -33,6 +34,7 @@ Public Class AppFixture
                         End If
                     End Sub
         UI.Run(Sub() Forms.frmMain.Show())
+        StartMessages = UI.Messages.ToArray
     End Sub
 
     Public Shared Function RegValue(ByVal sName As String) As String

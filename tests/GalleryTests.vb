@@ -83,21 +83,73 @@ Public Class GalleryTests
         Assert.Equal(3, Directory.GetFiles(sDest & "gal/images").Length)
         Assert.False(Directory.Exists(sDest & "gal.tmp") Or File.Exists(sDest & "gal.xml.tmp"))
 
+        ' Enough pictures that Stop comes while they are made.
         UI.Messages.Clear()
+        For i As Integer = 1 To 30
+            MakeJpeg(sSource, "n" & i & ".jpg", 1600, 1200)
+        Next
+        Dim oRunAndStop As Action = Sub() UI.Run(Sub()
+                                                      UI.OnTick = Sub()
+                                                                      If Forms.frmMain.Label_Etape.Text.StartsWith("Création ") And Forms.frmMain.Button_Stop.Visible Then
+                                                                          UI.OnTick = Nothing
+                                                                          Forms.frmMain.Button_Stop.PerformClick()
+                                                                      End If
+                                                                  End Sub
+                                                      Forms.frmMain.Button_Run.PerformClick()
+                                                      UI.OnTick = Nothing
+                                                  End Sub)
         sDest = NewFolder()
         UI.Run(Sub()
                    TypeFolders(sSource, sDest)
-                   UI.OnTick = Sub()
-                                   If Forms.frmMain.Label_Etape.Text.StartsWith("Création ") And Forms.frmMain.Button_Stop.Visible Then
-                                       UI.OnTick = Nothing
-                                       Forms.frmMain.Button_Stop.PerformClick()
-                                   End If
-                               End Sub
-                   Forms.frmMain.Button_Run.PerformClick()
-                   UI.OnTick = Nothing
+                   Forms.frmMain.ListView_Image.Items.Clear()
+                   Forms.frmMain.Button_LoadImage.PerformClick()
                End Sub)
+        oRunAndStop()
         Assert.True(Directory.Exists(sDest & "gal/images"))
         Assert.False(File.Exists(sDest & "gal.xml"))
+        Assert.Empty(UI.Messages)
+
+        ' Stopped over an earlier gallery, the run puts that gallery back.
+        sDest = NewFolder()
+        RunGallery(sDest, False, "800", True)
+        sXml = File.ReadAllText(sDest & "gal.xml")
+        oRunAndStop()
+        Assert.Equal(sXml, File.ReadAllText(sDest & "gal.xml"))
+        Assert.Equal(3, Directory.GetFiles(sDest & "gal/images").Length)
+        Assert.False(Directory.Exists(sDest & "gal.tmp") Or File.Exists(sDest & "gal.xml.tmp"))
+        Assert.Single(UI.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RunOverAnEarlierGalleryReplacesAStaleBackupAndKeepsTheTextsAsTyped()
+        Dim sDest As String = NewFolder()
+        RunGallery(sDest, False, "800", True)
+        File.WriteAllText(sDest & "gal.xml.tmp", "<gallery/>")
+        UI.Run(Sub()
+                   Forms.frmMain.ListView_Image.Items(0).SubItems(1).Text = "Tom & Jerry <3"
+                   Forms.frmMain.Button_Run.PerformClick()
+               End Sub)
+        Assert.Single(UI.Messages)
+        Assert.StartsWith("Le répertoire destination de la galerie est présent", UI.Messages(0))
+        Dim oXml As New XmlDocument
+        oXml.Load(sDest & "gal.xml")
+        Assert.Equal("Tom & Jerry <3", oXml.SelectSingleNode("/gallery/images/image/title").InnerText)
+        Assert.False(File.Exists(sDest & "gal.xml.tmp"))
+    End Sub
+
+    <Fact>
+    Public Sub RunWantsTheSizeOfTheChosenSide()
+        Dim sDest As String = NewFolder()
+        RunGallery(sDest, True, "", False)
+        ' Width mode takes the height box too for portrait pictures when their size is detected.
+        UI.Run(Sub()
+                   Forms.frmMain.RadioButton_GetWidth.Checked = True
+                   Forms.frmMain.CheckBox_DetectPictureSize.Checked = True
+                   Forms.frmMain.Button_Run.PerformClick()
+                   Forms.frmMain.ComboBox_Size.SelectedIndex = 1
+               End Sub)
+        Assert.Equal({"Vous devez indiquer les dimensions!", "Vous devez indiquer les dimensions!"}, UI.Messages)
+        Assert.False(Directory.Exists(sDest & "gal"))
     End Sub
 
     <Fact>

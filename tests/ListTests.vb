@@ -58,6 +58,22 @@ Public Class ListTests
         Assert.Equal(sFolder.TrimEnd("/"c) & "\", sLand(7))
         Assert.Equal("4 images", UI.GetValue(Function() Forms.frmMain.Label_Cnt.Text))
         Assert.Empty(UI.Messages)
+
+        ' Stop, clicked while the pictures load, ends the load.
+        For i As Integer = 1 To 40
+            MakeJpeg(sFolder, "n" & i & ".jpg", 1600, 1200)
+        Next
+        UI.Run(Sub()
+                   Forms.frmMain.ListView_Image.Items.Clear()
+                   UI.OnTick = Sub()
+                                   If Forms.frmMain.ListView_Image.Items.Count = 0 Or Not Forms.frmMain.Button_Stop.Visible Then Exit Sub
+                                   UI.OnTick = Nothing
+                                   Forms.frmMain.Button_Stop.PerformClick()
+                               End Sub
+                   Forms.frmMain.Button_LoadImage.PerformClick()
+                   UI.OnTick = Nothing
+               End Sub)
+        Assert.InRange(Names().Length, 1, 40)
     End Sub
 
     <Fact>

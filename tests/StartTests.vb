@@ -25,7 +25,7 @@ Public Class StartTests
                    Assert.Equal("Nom de la galerie:", Forms.frmMain.Label_Name.Text)
                    Assert.Equal({"800", "600"}, {Forms.frmMain.TextBox_ImageSizeWidth.Text, Forms.frmMain.TextBox_ImageSizeHeight.Text})
                End Sub)
-        Assert.Empty(UI.Messages)
+        Assert.Empty(oApp.StartMessages)
     End Sub
 
     <Fact>
