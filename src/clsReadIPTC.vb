@@ -111,6 +111,7 @@ Friend Class clsMetaIPTC
             End If
 
         Catch ex As Exception
+            FileClose(iFichier)
             MessageBox.Show(ex.Message & Environment.NewLine & " (clsIPTC)", My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
@@ -138,8 +139,8 @@ Friend Class clsReadIPTC
     End Property
     Public Sub GetIPTCTag(ByRef sFichier As String, ByVal ilpData As Integer)
 
+        Dim iFichier As Short
         Try
-            Dim iFichier As Short
             m_Name = ""
             Me.m_Tags.Clear()
 
@@ -209,16 +210,17 @@ Friend Class clsReadIPTC
 
                 If ident = &H404 Then
                     FileGet(iFichier, byte1)
-                    ' For example, a length of 5 skips 7 bytes and a length of 4 skips 5, while 0
-                    ' to 2 always skip 3.
-                    If byte1 > 2 Then
-                        Seek(iFichier, Seek(iFichier) + byte1 + 1 + (byte1 Mod 2))
+                    ' The name and its length byte are padded to an even size, then the two high
+                    ' bytes of the size are skipped. For example, a length of 5 skips 7 bytes, a
+                    ' length of 4 skips 7, and 0 skips 3.
+                    If byte1 > 0 Then
+                        Seek(iFichier, Seek(iFichier) + byte1 + 3 - (byte1 Mod 2))
                     Else
                         Seek(iFichier, Seek(iFichier) + 3)
                     End If
-                    ' This size is a big-endian Short, so values of 32768 or more come out
-                    ' negative and no tag is read.
-                    m_Size = ReadShort(iFichier, clsEndianRW.AlignT.motorola)
+                    ' This size is a big-endian Short, read as unsigned so that values of 32768 or
+                    ' more stay positive.
+                    m_Size = ReadShort(iFichier, clsEndianRW.AlignT.motorola) And &HFFFF
                     Dim _DataSize As Integer = 0
                     ' _DataSize changes only inside ReadTag, so the loop ends only when ReadTag
                     ' moves it up to m_Size.
@@ -232,6 +234,7 @@ Friend Class clsReadIPTC
             End If
             FileClose(iFichier)
         Catch ex As Exception
+            FileClose(iFichier)
             MessageBox.Show(ex.Message & Environment.NewLine & " (CIPTC)", My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try

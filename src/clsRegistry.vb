@@ -171,7 +171,7 @@ Public Class clsRegistry
             ByVal sSubKey As String, ByVal KeyPermissions As RegistryKeyPermissionCheck) As Boolean
 
         Try
-            ClassKey.CreateSubKey(sSubKey, KeyPermissions)
+            ClassKey.CreateSubKey(sSubKey, KeyPermissions).Close()
             Return True
         Catch ex As Exception
             Return False
@@ -409,7 +409,7 @@ Public Class clsRegistry
         Dim result As Int32
         Dim samDesired As Int32
 
-        Dim phkResult As Int32
+        Dim phkResult As IntPtr
 
         Try
             ' A zero handle from GetRegistryKeyHandle means the parent could not be read, and
@@ -424,19 +424,19 @@ Public Class clsRegistry
             If Writeable Then samDesired = RegistryRights.WriteKey
             result = RegOpenKeyEx(GetRegistryKeyHandle(ParentKey), SubKeyName, 0, samDesired Or Options, phkResult)
             If Not result = 0 Then
-                Dim exWin32 As Win32Exception = New Win32Exception()
+                Dim exWin32 As Win32Exception = New Win32Exception(result)
                 Throw New Exception("OpenSubKey: Exception encountered opening key", exWin32)
             End If
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
-        ' The handle is wrapped with ownsHandle False, so closing the returned key does not
-        ' release the native handle.
-        Return PointerToRegistryKey(CType(phkResult, IntPtr), Writeable, False)
+        ' The handle is wrapped with ownsHandle True, so closing the returned key releases the
+        ' native handle.
+        Return PointerToRegistryKey(phkResult, Writeable, True)
     End Function
 
     <DllImport("advapi32.dll", EntryPoint:="RegOpenKeyEx", CharSet:=CharSet.Auto, SetLastError:=True)> _
-    Private Shared Function RegOpenKeyEx(ByVal hKey As IntPtr, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpSubKey As String, ByVal ulOptions As Int32, ByVal samDesired As Int32, ByRef phkResult As Int32) As Int32
+    Private Shared Function RegOpenKeyEx(ByVal hKey As IntPtr, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpSubKey As String, ByVal ulOptions As Int32, ByVal samDesired As Int32, ByRef phkResult As IntPtr) As Int32
     End Function
 
     ''' <summary>

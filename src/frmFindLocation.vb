@@ -15,7 +15,7 @@ Public Class frmFindLocation
             TextBox_Location.Text = ""
             TextBox_Result.Text = ""
 
-            Dim sTmp As String = GetHttpWebRequest("http://maps.google.com/maps/geo?output=xml&q=" & TextBox_Adresse.Text)
+            Dim sTmp As String = GetHttpWebRequest("http://maps.google.com/maps/geo?output=xml&q=" & Uri.EscapeDataString(TextBox_Adresse.Text))
 
             Dim st As Integer
             Dim en As Integer

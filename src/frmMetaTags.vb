@@ -48,6 +48,7 @@ Friend Class frmMetaTags
             Button_View.Enabled = True
 
         Catch ex As Exception
+            Button_View.Enabled = False
             MessageBox.Show(ex.Message & System.Environment.NewLine & " (ReadIPTC)", My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -516,8 +517,9 @@ Friend Class frmMetaTags
                     frmView.ShowImage("", cMetaEXIF.ImageThumbnail)
                     frmView.Activate()
                 End If
-            Else
-                ' SubItems(2) is the ID column, which has width 0.
+            ElseIf ListView_MetaTags.FocusedItem.SubItems.Count > 2 Then
+                ' SubItems(2) is the ID column, which has width 0. Group header rows have no
+                ' sub-items and show nothing.
                 sValue = "Tag Name  = " & ListView_MetaTags.FocusedItem.Text & System.Environment.NewLine & "Tag Value  = " & ListView_MetaTags.FocusedItem.SubItems(1).Text & System.Environment.NewLine & "Tag ID       = " & ListView_MetaTags.FocusedItem.SubItems(2).Text
                 MessageBox.Show(sValue, " MetaData Tag info.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -582,13 +584,14 @@ Friend Class frmMetaTags
 
     ''' <summary>
     ''' The argument is inverted: True disables the buttons and False enables them. Next, Previous,
-    ''' View and Help are not touched.
+    ''' View and Help are not touched. Save comes back only with View, which ReadMetaTags enables
+    ''' after a read that worked.
     ''' </summary>
     Private Sub DesabledObject(ByVal bValue As Boolean)
         bValue = Not bValue
         Button_Refresh.Enabled = bValue
         Button_Open.Enabled = bValue
-        Button_Save.Enabled = bValue
+        Button_Save.Enabled = bValue And Button_View.Enabled
         Button_Exit.Enabled = bValue
     End Sub
 

@@ -48,9 +48,9 @@ Public Class frmSelectImages
                     thumb = New Bitmap(75, 75)
                     g = Graphics.FromImage(thumb)
                     g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
-                    g.DrawImage(bm, New Rectangle(0, 0, 15, 15), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
+                    g.DrawImage(bm, New Rectangle(0, 0, 75, 75), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
                     Dim sPictureName As String = ImageFile.Substring(ImageFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
-                    ImageList1.Images.Add(New Bitmap(bm, ImageList1.ImageSize))
+                    ImageList1.Images.Add(New Bitmap(thumb, ImageList1.ImageSize))
                     ' The image index t must match the order in which images enter ImageList1, so
                     ' t only grows after a successful Add.
                     ListView_Image.Items.Add(sPictureName, t)
@@ -111,6 +111,7 @@ Public Class frmSelectImages
                     Dim bm As New Bitmap((frmMain.TextBox_RepSource.Text & ListView_Image.Items.Item(t).Text).Replace("\", IO.Path.DirectorySeparatorChar))
                     lineitem.SubItems.Add(bm.Size.Width.ToString)  'Largeur
                     lineitem.SubItems.Add(bm.Size.Height.ToString)  'Hauteur
+                    bm.Dispose()
                     Dim fi As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(frmMain.TextBox_RepSource.Text & "" & ListView_Image.Items.Item(t).Text)
                     Dim Date_Modification As Date = fi.LastWriteTime
                     ' Uses the current culture's short date and short time formats.

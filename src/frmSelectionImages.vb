@@ -78,13 +78,13 @@ Public Class frmSelectionImages
                     oImageThumb = New Bitmap(75, 75)
                     SourceGraphic = Graphics.FromImage(oImageThumb)
                     SourceGraphic.InterpolationMode = InterpolationMode.HighQualityBicubic
-                    SourceGraphic.DrawImage(oImage, New Rectangle(0, 0, 15, 15), New Rectangle(0, 0, oImage.Width, oImage.Height), GraphicsUnit.Pixel)
+                    SourceGraphic.DrawImage(oImage, New Rectangle(0, 0, 75, 75), New Rectangle(0, 0, oImage.Width, oImage.Height), GraphicsUnit.Pixel)
 
                     ' Isole la clé (nom de fichier seul)
                     key = sImage.Substring(sImage.LastIndexOf("\") + 1)
 
                     ' Ajoute les images
-                    ImageList1.Images.Add(oImage)
+                    ImageList1.Images.Add(New Bitmap(oImageThumb, ImageList1.ImageSize))
                     ' The image index i equals the image's position in ImageList1 because both
                     ' lists are appended in the same order and i only grows after both adds.
                     ListView_Image.Items.Add(key, i)
@@ -166,6 +166,7 @@ Public Class frmSelectionImages
                     img = New Bitmap(frmMain.TextBox_RepSource.Text & ListView_Image.Items.Item(i).Text)
                     Item.SubItems.Add(img.Size.Width.ToString)
                     Item.SubItems.Add(img.Size.Height.ToString)
+                    img.Dispose()
 
                     oFI = My.Computer.FileSystem.GetFileInfo(frmMain.TextBox_RepSource.Text & "" & ListView_Image.Items.Item(i).Text)
                     dDate = oFI.LastWriteTime

@@ -98,14 +98,14 @@ Public Class frmSetInfosImage
         Dim ResultMsg As Integer
         Dim nIndex As Integer
 
-        ' Under Option Compare Text these string comparisons ignore case, so an edit that only
-        ' changes letter case counts as no change and no prompt appears.
+        ' Equals compares with case, which Option Compare Text would ignore, so an edit that only
+        ' changes letter case is still seen as a change.
         Try
             'Vérifie si des modifications ont été faite avant de changer d'image
             'ou de fermer la feuille
-            If frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text = TextBox_Titre.Text And _
-               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text = TextBox_Desc.Text And _
-               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text = TextBox_Date.Text Then
+            If frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) And _
+               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) And _
+               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text.Equals(TextBox_Date.Text) Then
 
                 'Pas de modification faite donc
             Else    'des modifications ont été faites, demande si on doit les enregistrer
@@ -120,9 +120,13 @@ Public Class frmSetInfosImage
                 ResultMsg = MessageBox.Show(errMsg, String.Concat(TableMsg), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
 
                 ' DialogResult.OK is 1. Cancel only skips saving; the move to the other picture
-                ' still happens below.
+                ' still happens below. A save refused for a forbidden character keeps this
+                ' picture, so the edits are not lost.
                 If ResultMsg = 1 Then   'Modifications doivent être faites
                     Button_Set_Click(sender, e)
+                    If Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) Or _
+                       Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) Or _
+                       Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text.Equals(TextBox_Date.Text) Then Exit Try
                 End If
             End If
 
@@ -174,9 +178,9 @@ Public Class frmSetInfosImage
         Try
             'Vérifie si des modifications ont été faite avant de changer d'image
             'ou de fermer la feuille
-            If frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text = TextBox_Titre.Text And _
-               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text = TextBox_Desc.Text And _
-               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text = TextBox_Date.Text Then
+            If frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) And _
+               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) And _
+               frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text.Equals(TextBox_Date.Text) Then
 
                 'Pas de modification faite donc
             Else    'des modifications ont été faites, demande si on doit les enregistrer
@@ -192,6 +196,9 @@ Public Class frmSetInfosImage
 
                 If ResultMsg = 1 Then   'Modifications doivent être faites
                     Button_Set_Click(sender, e)
+                    If Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) Or _
+                       Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) Or _
+                       Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(3).Text.Equals(TextBox_Date.Text) Then Exit Try
                 End If
             End If
 
@@ -280,6 +287,7 @@ Public Class frmSetInfosImage
                 ' The whole source rectangle is drawn into the smaller target, so high-quality
                 ' bicubic interpolation controls how the image is downscaled.
                 grDst.DrawImage(bitSrc, New Rectangle(0, 0, nWidth, nHeight), New Rectangle(0, 0, bitSrc.Width, bitSrc.Height), GraphicsUnit.Pixel)
+                bitSrc.Dispose()
                 frmView.PictureBox_Photo.Image = bitDst
                 Application.DoEvents()
 

@@ -436,6 +436,7 @@ Class frmUpdateBatch
                 End Try
             End With
         Finally
+            If bCalcItem IsNot Nothing Then bCalcItem.Dispose()
             Button_Set.Enabled = True
             Button_Exit.Enabled = True
             RadioButton_MajImg.Enabled = True

@@ -422,7 +422,7 @@ Module modGeneral
             Dim M As Match = Regex.Match(sValue, "^[\d\s]*(\.[\d\s]+|[\d\s]*)")
 
             If M.Value <> "" Then
-                Return Convert.ToDouble(Regex.Replace(M.Value, "\s+", ""))
+                Return Convert.ToDouble(Regex.Replace(M.Value, "\s+", ""), Globalization.CultureInfo.InvariantCulture)
             Else
                 Return 0
             End If

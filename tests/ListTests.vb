@@ -167,10 +167,17 @@ Public Class ListTests
                    Assert.Equal(New Date(2019, 1, 2).ToLongDateString, oList.Items(1).SubItems(3).Text)
                    f.Button_Previous.PerformClick()
                    Assert.Equal("Plage", f.TextBox_Titre.Text)
+                   Assert.Empty(UI.Messages)
+
+                   ' A save refused for a forbidden character keeps the picture and its edits.
+                   f.TextBox_Titre.Text = "Tom & Jerry"
+                   f.Button_Next.PerformClick()
+                   Assert.Equal({"a.jpg", "Tom & Jerry", "Plage"}, {f.Label_Name.Text, f.TextBox_Titre.Text, oList.Items(0).SubItems(1).Text})
                    f.Close()
                    oList.Items.Clear()
                End Sub)
-        Assert.Empty(UI.Messages)
+        Assert.Equal(2, UI.Messages.Count)
+        Assert.Contains("(&, <, >)", UI.Messages(1))
     End Sub
 
     <Fact>
