@@ -136,7 +136,7 @@ Public Class clsInifile
         Dim nSize As Integer
         Dim nLen As Integer
         Dim pReturnedString As IntPtr
-        Dim strAllKeyNames As String
+        Dim strKeyValue As String
 
         Try
             ' A missing file returns "" without calling the API. A missing key also returns ""
@@ -148,10 +148,10 @@ Public Class clsInifile
                 nSize = GetPrivateProfileString(sSectionName, sKeyName, "", pReturnedString, 255, sFileName)
 
                 ' Convert the returned pointer to a string.  
-                strAllKeyNames = Marshal.PtrToStringAnsi(pReturnedString, nSize)
+                strKeyValue = Marshal.PtrToStringAnsi(pReturnedString, nSize)
 
                 Marshal.FreeHGlobal(pReturnedString)
-                GetKeyName = strAllKeyNames
+                GetKeyName = strKeyValue
             Else : GetKeyName = ""
             End If
         Catch ex As Exception

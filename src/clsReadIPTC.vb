@@ -93,16 +93,16 @@ Friend Class clsMetaIPTC
                 For i As Integer = 0 To m_IPTC.Tags.Count - 1
                     Dim Name As String = ""
                     tmp = m_IPTC.Tags(i)
-                    Dim tagname As String = m_IPTC.Tags(i).GetTagNameIPTC(Name)
+                    Dim sTagValue As String = m_IPTC.Tags(i).GetTagNameIPTC(Name)
                     Dim DataSetNum As Integer = CInt(m_IPTC.Tags(i).DataSetNumber)
-                    If tagname <> "" Then
+                    If sTagValue <> "" Then
                         ' A slot 0 with no TagName marks the shared list as unused, so the first
                         ' value fills it instead of growing it. V_MetaData must already hold at
                         ' least one element.
                         If V_MetaData(0).TagName IsNot Nothing Then
                             ReDim Preserve V_MetaData(V_MetaData.GetUpperBound(0) + 1)
                         End If
-                        V_MetaData(V_MetaData.GetUpperBound(0)).TagValue = tagname.Replace(vbNullChar, "")
+                        V_MetaData(V_MetaData.GetUpperBound(0)).TagValue = sTagValue.Replace(vbNullChar, "")
                         V_MetaData(V_MetaData.GetUpperBound(0)).TagID = DataSetNum
                         V_MetaData(V_MetaData.GetUpperBound(0)).TagName = Name
                         V_MetaData(V_MetaData.GetUpperBound(0)).TagGroup = "IPTC"

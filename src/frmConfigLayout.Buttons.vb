@@ -7,7 +7,7 @@ Partial Public Class frmConfigLayout
 #End Region
 
 #Region "Form Load "
-    Private Sub frmLayout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConfigLayout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Language
         Language(Me)
 

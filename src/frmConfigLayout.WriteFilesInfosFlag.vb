@@ -64,10 +64,10 @@ Partial Public Class frmConfigLayout
                 sBgImg = " url('" & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1) & "')"
               Else
                 sBgImg = " url('" & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1) & "')"
-                Dim fileSource As String = sPath & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1)
+                Dim sRepBackgroundDest As String = sPath & TextBox_BackGroundImage.Text.Substring(TextBox_BackGroundImage.Text.LastIndexOf("\") + 1)
                 ' The copy only happens when no file of that name is in the output folder yet. An
                 ' existing file with the same name is kept even if its content differs.
-                If System.IO.File.Exists(fileSource) = False Then System.IO.File.Copy(TextBox_BackGroundImage.Text, fileSource, True)
+                If System.IO.File.Exists(sRepBackgroundDest) = False Then System.IO.File.Copy(TextBox_BackGroundImage.Text, sRepBackgroundDest, True)
               End If
               ' These build the rest of the CSS background shorthand. With repeat, center and
               ' fixed checked this gives, for example, "background: #FF0000 url('bg.jpg') repeat
@@ -389,15 +389,15 @@ Partial Public Class frmConfigLayout
       Or System.IO.File.Exists(sRepDest & "xml_gallery.css") = False Then
         ' This is the translated prompt. The French text is used when the key is absent. The
         ' second key is appended only when the first one was found.
-        Dim DemandePast As String = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsgBox#25")
-        If DemandePast = "" Then
-          DemandePast = "Les fichiers sources ne sont pas présents dans le répertoire de destination de la galerie. Ces fichiers sont nécessaires pour l'application de la mise en page." & _
+        Dim sMessage As String = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsgBox#25")
+        If sMessage = "" Then
+          sMessage = "Les fichiers sources ne sont pas présents dans le répertoire de destination de la galerie. Ces fichiers sont nécessaires pour l'application de la mise en page." & _
                         Environment.NewLine & _
                         "Désirez-vous les importer?"
         Else
-          DemandePast = DemandePast & Environment.NewLine & cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsgBox#26")
+          sMessage = sMessage & Environment.NewLine & cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsgBox#26")
         End If
-        Dim DemandeMsg As DialogResult = MessageBox.Show(DemandePast, V_Warning & " -" & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+        Dim DemandeMsg As DialogResult = MessageBox.Show(sMessage, V_Warning & " -" & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
         ' OK imports the files, and Cancel returns False so that nothing is written.
         If DemandeMsg = Windows.Forms.DialogResult.Cancel Then
           ValideSourcesFiles = False

@@ -149,51 +149,51 @@ Public Class frmCopyInfos
 
 
             ' ------------------------- Type 2 (Exif)------------
-            Dim lic As Integer() = {270, 269, 33432, 315, 271, 272, 305, 40091, 40092,
+            Dim EXIFTagID As Integer() = {270, 269, 33432, 315, 271, 272, 305, 40091, 40092,
                                 40093, 40095, 40094, 306, 36867}
-            ' Paired by index with lic. Both arrays must keep the same length and order, or names
-            ' and values get mismatched or the loop runs past the end of lic2.
-            Dim lic2 As String() = {"[EXIF:Description]", "[EXIF:DocumentName]", "[EXIF:Copyright]", "[EXIF:Artist]",
+            ' Paired by index with EXIFTagID. Both arrays must keep the same length and order, or
+            ' names and values get mismatched or the loop runs past the end of EXIFTagName.
+            Dim EXIFTagName As String() = {"[EXIF:Description]", "[EXIF:DocumentName]", "[EXIF:Copyright]", "[EXIF:Artist]",
                                 "[EXIF:Make]", "[EXIF:Model]", "[EXIF:Software]", "[EXIF:Title]", "[EXIF:Comment]",
                                 "[EXIF:Author]", "[EXIF:Subject]", "[EXIF:Keywords]", "[EXIF:ModifyDate]",
                                 "[EXIF:DateTimeOriginal]"}
-            For i As Integer = 0 To lic.GetUpperBound(0)
+            For i As Integer = 0 To EXIFTagID.GetUpperBound(0)
                 sValue = ""
                 sTag = ""
-                GetMetaTagValue(lic(i), sValue, sTag, "EXIF")
+                GetMetaTagValue(EXIFTagID(i), sValue, sTag, "EXIF")
                 ' Entries read "name  -> value" when the tag has a value, or just the name
                 ' otherwise. The LostFocus and timer code cut everything from two characters
                 ' before "-> ".
-                ComboBox_Titre.Items.Add(lic2(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
-                ComboBox_Desc.Items.Add(lic2(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
+                ComboBox_Titre.Items.Add(EXIFTagName(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
+                ComboBox_Desc.Items.Add(EXIFTagName(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
             Next
 
             ' ------------ Type 3 (iptc) ------------
-            Dim lic3 As Integer() = {122, 80, 85, 120, 15, 90, 116, 101, 110, 105, 5, 95, 115, 55}
-            ' Paired by index with lic3 in the same way.
-            Dim lic4 As String() = {"[IPTC:Writer-Editor]", "[IPTC:By-line]", "[IPTC:By-lineTitle]", _
+            Dim IPTCTagID As Integer() = {122, 80, 85, 120, 15, 90, 116, 101, 110, 105, 5, 95, 115, 55}
+            ' Paired by index with IPTCTagID in the same way.
+            Dim IPTCTagName As String() = {"[IPTC:Writer-Editor]", "[IPTC:By-line]", "[IPTC:By-lineTitle]", _
                                 "[IPTC:Caption-Abstract]", "[IPTC:Category]", "[IPTC:City]", "[IPTC:CopyrightNotice]", _
                                 "[IPTC:Country-PrimaryLocationName]", "[IPTC:Credit]", "[IPTC:Headline]", _
                                 "[IPTC:ObjectName]", "[IPTC:Province-State]", "[IPTC:Source]", "[IPTC:DateCreated]"}
 
-            For i As Integer = 0 To lic3.GetUpperBound(0)
+            For i As Integer = 0 To IPTCTagID.GetUpperBound(0)
                 sValue = ""
                 sTag = ""
-                GetMetaTagValue(lic3(i), sValue, sTag, "IPTC")
-                ComboBox_Titre.Items.Add(lic4(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
-                ComboBox_Desc.Items.Add(lic4(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
+                GetMetaTagValue(IPTCTagID(i), sValue, sTag, "IPTC")
+                ComboBox_Titre.Items.Add(IPTCTagName(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
+                ComboBox_Desc.Items.Add(IPTCTagName(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
             Next
 
             'Ajout des Tags Date
-            Dim dc As Integer() = {306, 36867, 55}
-            ' Paired by index with dc in the same way.
-            Dim dc2 As String() = {"[EXIF:ModifyDate]", "[EXIF:DateTimeOriginal]", "[IPTC:DateCreated]"}
-            For i As Integer = 0 To dc.GetUpperBound(0)
+            Dim TagDateID As Integer() = {306, 36867, 55}
+            ' Paired by index with TagDateID in the same way.
+            Dim TagDateName As String() = {"[EXIF:ModifyDate]", "[EXIF:DateTimeOriginal]", "[IPTC:DateCreated]"}
+            For i As Integer = 0 To TagDateID.GetUpperBound(0)
                 sValue = ""
                 sTag = ""
                 sTemp = ""
-                GetMetaTagValue(dc(i), sValue, sTag, sTemp)
-                ComboBox_Date.Items.Add(dc2(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
+                GetMetaTagValue(TagDateID(i), sValue, sTag, sTemp)
+                ComboBox_Date.Items.Add(TagDateName(i) & vbIIf(sValue <> "", "  -> " & sValue, ""))
             Next
 
             'Ajout des Tags Location

@@ -188,9 +188,9 @@ Public Class frmLayout
             ' RestoreDirectory puts the process's current directory back after the dialog closes.
             openFileDialog.RestoreDirectory = True
             If openFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim contents As String = openFileDialog.FileName
-                sRepImages = IO.Path.GetDirectoryName(contents)
-                TextBox_BackGroundImage.Text = contents
+                Dim FoundFile As String = openFileDialog.FileName
+                sRepImages = IO.Path.GetDirectoryName(FoundFile)
+                TextBox_BackGroundImage.Text = FoundFile
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message & Environment.NewLine & " (Button_Browse_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -854,9 +854,9 @@ Public Class frmLayout
 
             'Actualisation des champs Background dans le fichier html
             Dim sPageHTML As String = sPath & "xml_gallery.xml"
-            Dim sRepBackground As String = ""
+            Dim sBgImg As String = ""
             Dim sBackground As String = ""
-            Dim sNoRepeat As String = ""
+            Dim sBgPos As String = ""
             Dim sRepBackgroundDest As String = ""
             Try
                 oSR = New System.IO.StreamReader(sPageHTML, System.Text.Encoding.Default)
@@ -869,8 +869,8 @@ Public Class frmLayout
                     ' ReadFilesInfosFlag and the next apply can still find it. A flagged line
                     ' whose text box is empty keeps the line read, flag included.
                     If vbInStr(1, sLine, "<!-- Flag:Background -->") > 0 Then
-                        sRepBackground = ""
-                        sNoRepeat = ""
+                        sBgImg = ""
+                        sBgPos = ""
                         If TextBox_BackGroundImage.Text <> "" Then
                             ' A text starting with "#" names a built-in theme image, set by
                             ' ComboBox_Profil_SelectedIndexChanged. Its picture comes from
@@ -888,9 +888,9 @@ Public Class frmLayout
                                     ' or not the save worked.
                                     If Not MyPictureBox Is Nothing Then MyPictureBox.Dispose()
                                 End Try
-                                sRepBackground = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
+                                sBgImg = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
                             Else
-                                sRepBackground = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
+                                sBgImg = " url('" & IO.Path.GetFileName(TextBox_BackGroundImage.Text) & "')"
                                 'Copie de l'image dans le dossier de la galerie
                                 sRepBackgroundDest = sPath & IO.Path.GetFileName(Me.TextBox_BackGroundImage.Text)
                                 ' A file of the same name already in the gallery folder is kept,
@@ -903,18 +903,18 @@ Public Class frmLayout
                             ' Placement words are added only when an image is set; a colour alone
                             ' gets no repeat or position keywords.
                             If CheckBox_Repeat.Checked = True Then
-                                sNoRepeat = sNoRepeat & " repeat"
+                                sBgPos = sBgPos & " repeat"
                             Else
-                                sNoRepeat = sNoRepeat & " no-repeat"
+                                sBgPos = sBgPos & " no-repeat"
                             End If
                             If CheckBox_Center.Checked Then
-                                sNoRepeat = sNoRepeat & " center"
+                                sBgPos = sBgPos & " center"
                             End If
                             If CheckBox_Top.Checked Then
-                                sNoRepeat = sNoRepeat & " top"
+                                sBgPos = sBgPos & " top"
                             End If
                             If CheckBox_Fixed.Checked = True Then
-                                sNoRepeat = sNoRepeat & " fixed"
+                                sBgPos = sBgPos & " fixed"
                             End If
                         End If
                         sBackground = ""
@@ -925,11 +925,11 @@ Public Class frmLayout
                             ' file's path first.
                             sBackground = " #" & TextBox_BackColor.Text
                         End If
-                        If sRepBackground <> "" Or sBackground <> "" Then
+                        If sBgImg <> "" Or sBackground <> "" Then
                             ' Order is colour, url, then placement words. Example: colour FFFFFF,
                             ' image bg.jpg, all boxes checked gives "body { background: #FFFFFF
                             ' url('bg.jpg') repeat center top fixed; } <!-- Flag:Background -->".
-                            sNewLine(sNewLine.GetUpperBound(0)) = "            body { background:" & sBackground & sRepBackground & sNoRepeat & "; } <!-- Flag:Background -->"
+                            sNewLine(sNewLine.GetUpperBound(0)) = "            body { background:" & sBackground & sBgImg & sBgPos & "; } <!-- Flag:Background -->"
                         Else
                             ' With neither colour nor image, the bare flag comment is still
                             ' written, so a later apply can fill the line again.

@@ -75,8 +75,8 @@ Partial Public Class frmMain
                 End Try
 
                 Dim fi As FileInfo = My.Computer.FileSystem.GetFileInfo(fileName)
-                Dim timCrea2 As Date = fi.LastWriteTime
-                ListviewItem.SubItems.Add(timCrea2.ToShortDateString() & " " & timCrea2.ToShortTimeString())
+                Dim Date_Modification As Date = fi.LastWriteTime
+                ListviewItem.SubItems.Add(Date_Modification.ToShortDateString() & " " & Date_Modification.ToShortTimeString())
                 ListviewItem.SubItems.Add(TextBox_RepSource.Text)
                 ' Keeps the text after the first space and puts the current count before it, so "0
                 ' images" becomes "5 images" after five rows.
@@ -345,21 +345,21 @@ Partial Public Class frmMain
                 frmSetInfosImage.Close()
             End If
 
-            Dim iII As Integer
-            For iII = 0 To ListView_Image.Items.Count - 1
+            Dim i As Integer
+            For i = 0 To ListView_Image.Items.Count - 1
 
                 ' The For bound was fixed when the loop began, so once rows are removed the index
                 ' can pass the last row; leaving here ends the scan.
-                If iII > ListView_Image.Items.Count - 1 Then
+                If i > ListView_Image.Items.Count - 1 Then
                     Exit Sub
                 End If
 
-                If ListView_Image.Items.Item(iII).Selected = True Then
+                If ListView_Image.Items.Item(i).Selected = True Then
                     Dim sMsg As String = cInifile.GetKeyName(V_TraducIniPath, V_Language, "MsbBox#6")
                     If sMsg = "" Then
-                        sMsg = "Voulez-vous vraiment supprimer " & ListView_Image.Items.Item(iII).Text
+                        sMsg = "Voulez-vous vraiment supprimer " & ListView_Image.Items.Item(i).Text
                     Else
-                        sMsg &= " " & ListView_Image.Items.Item(iII).Text
+                        sMsg &= " " & ListView_Image.Items.Item(i).Text
                     End If
 
                     Dim rep As DialogResult = MessageBox.Show(sMsg, V_Warning, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -368,10 +368,10 @@ Partial Public Class frmMain
                         ' selected rows are kept.
                         Exit For
                     End If
-                    ListView_Image.Items.RemoveAt(iII)
+                    ListView_Image.Items.RemoveAt(i)
                     ' Setting the index to -1 makes Next bring it back to 0, so after each removal
                     ' the scan restarts from the top and the shifted indexes are never skipped.
-                    iII = -1
+                    i = -1
                 End If
             Next
         Catch ex As Exception

@@ -363,19 +363,19 @@ Partial Public Class frmMain
                     ' missing folder throws and restores.
                     Dim aSourceFil As String() = Directory.GetFiles(System.AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles", "*.*", SearchOption.TopDirectoryOnly)
                     Dim LvItem As New ListViewItem
-                    Dim sCrtSerie = ""
+                    Dim sMaj = ""
 
                     Dim sFile As String
-                    Dim sTmpFile As String
+                    Dim sRepDestFile As String
 
                     For Each sFile In aSourceFil
 
-                        sTmpFile = TextBox_RepDest.Text & sFile.Substring(sFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
-                        ' sCrtSerie stays empty, so a file already in the destination is kept and
+                        sRepDestFile = TextBox_RepDest.Text & sFile.Substring(sFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
+                        ' sMaj stays empty, so a file already in the destination is kept and
                         ' only missing ones are copied.
-                        If Not File.Exists(sTmpFile) Or sCrtSerie = "y" Then 'Le fichier ne porte pas à confusion on le copie
-                            File.Copy(sFile, sTmpFile, True)
-                        ElseIf sCrtSerie = "" Then
+                        If Not File.Exists(sRepDestFile) Or sMaj = "y" Then 'Le fichier ne porte pas à confusion on le copie
+                            File.Copy(sFile, sRepDestFile, True)
+                        ElseIf sMaj = "" Then
 
                         End If
 

@@ -127,7 +127,7 @@ Friend Class frmMetaTags
         frmView.Activate()
     End Sub
 
-    Private Sub Button_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Import.Click
+    Private Sub Button_Import_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Import.Click
         frmImportMetaData.ShowDialog()
     End Sub
 
@@ -274,22 +274,22 @@ Friend Class frmMetaTags
     End Sub
 
     ''' <summary>
-    ''' bNoIPTC = True lists the IPTC rows. The edit fields are filled either way.
+    ''' bIPTC = True lists the IPTC rows. The edit fields are filled either way.
     ''' </summary>
-    Private Sub FillInfoIPTC(Optional ByVal bNoIPTC As Boolean = True)
+    Private Sub FillInfoIPTC(Optional ByVal bIPTC As Boolean = True)
         Try
             If V_MetaData Is Nothing Then Exit Sub
 
             Dim tmpItem As ListViewItem = Nothing
 
-            If bNoIPTC = True Then
+            If bIPTC = True Then
                 tmpItem = ListView_MetaTags.Items.Add("[IPTC]")
                 tmpItem.BackColor = Color.LightGreen
             End If
 
             For i As Integer = 0 To V_MetaData.GetUpperBound(0)
                 If V_MetaData(i).TagGroup = "IPTC" Then
-                    If bNoIPTC = True Then
+                    If bIPTC = True Then
                         tmpItem = ListView_MetaTags.Items.Add(V_MetaData(i).TagName)
                         tmpItem.SubItems.Add(V_MetaData(i).TagValue)
                         tmpItem.SubItems.Add(CStr(V_MetaData(i).TagID))
@@ -357,9 +357,9 @@ Friend Class frmMetaTags
                 Case 55
                     Dim dtDate As Date
                     dtDate = CDate(sTagValue)
-                    Dim shour As String = CStr(dtDate.Day)
+                    Dim sDay As String = CStr(dtDate.Day)
 
-                    If shour.Length = 1 Then shour = "0" & shour
+                    If sDay.Length = 1 Then sDay = "0" & sDay
 
                     dtDate = CDate(sTagValue)
                     Dim sMonth As String = CStr(dtDate.Month)
@@ -368,7 +368,7 @@ Friend Class frmMetaTags
                     dtDate = CDate(sTagValue)
                     Dim sYear As String = CStr(dtDate.Year)
 
-                    TextBox_IptcDate.Text = sYear & "-" & sMonth & "-" & shour
+                    TextBox_IptcDate.Text = sYear & "-" & sMonth & "-" & sDay
 
                 Case 90
                     TextBox_IptcCity.Text = sTagValue

@@ -12,7 +12,7 @@ Class frmUpdateBatch
     Private bExit As Boolean = False 'Si on sort du Radio.Click ou ComboBox
 
     'Load des infos pour la page d'exif
-    Private Sub frmSetInfosList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUpdateBatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Ajuster la langue
         modGeneral.Language(Me)
         'Ajuster le background
@@ -143,7 +143,7 @@ Class frmUpdateBatch
 
                 ' Varaibles de descriptions des TAGs
                 Dim TagValue_Out As String = ""
-                Dim TagType_Out As String = ""
+                Dim TagName_Out As String = ""
                 Dim sDateTag As String = ""
 
                 '##################################################################
@@ -157,9 +157,9 @@ Class frmUpdateBatch
 
                 For i As Integer = 0 To EXIFTagID.GetUpperBound(0)
                     TagValue_Out = ""
-                    TagType_Out = ""
+                    TagName_Out = ""
 
-                    modGeneral.GetMetaTagValue(EXIFTagID(i), TagValue_Out, TagType_Out, "EXIF")
+                    modGeneral.GetMetaTagValue(EXIFTagID(i), TagValue_Out, TagName_Out, "EXIF")
 
                     ' Entries look like "[EXIF:Title]  -> Sunset" when the tag has a value. The
                     ' preview part is stripped again by LostFocus and by the timer.
@@ -177,9 +177,9 @@ Class frmUpdateBatch
 
                 For i As Integer = 0 To IPTCTagID.GetUpperBound(0)
                     TagValue_Out = ""
-                    TagType_Out = ""
+                    TagName_Out = ""
 
-                    modGeneral.GetMetaTagValue(IPTCTagID(i), TagValue_Out, TagType_Out, "IPTC")
+                    modGeneral.GetMetaTagValue(IPTCTagID(i), TagValue_Out, TagName_Out, "IPTC")
 
                     ComboBox_Titre.Items.Add(IPTCTagName(i) & modGeneral.vbIIf(TagValue_Out <> "", "  -> " & TagValue_Out, ""))
                     ComboBox_Desc.Items.Add(IPTCTagName(i) & modGeneral.vbIIf(TagValue_Out <> "", "  -> " & TagValue_Out, ""))
@@ -195,9 +195,9 @@ Class frmUpdateBatch
 
                 For i As Integer = 0 To TagDateID.GetUpperBound(0)
                     TagValue_Out = ""
-                    TagType_Out = ""
+                    TagName_Out = ""
                     sDateTag = ""
-                    modGeneral.GetMetaTagValue(TagDateID(i), TagValue_Out, TagType_Out, sDateTag)
+                    modGeneral.GetMetaTagValue(TagDateID(i), TagValue_Out, TagName_Out, sDateTag)
 
                     ComboBox_Date.Items.Add(TagDateName(i) & modGeneral.vbIIf(TagValue_Out <> "", "  -> " & TagValue_Out, ""))
                 Next
