@@ -30,7 +30,6 @@ Public Class clsInifile
 
     'Tester l'existence de la section dans le fichier Ini
     Public Function ExisteSection(ByVal sFileName As String, ByVal sSectionName As String) As Boolean
-        Dim nSize As Integer
         Dim nLen As Integer
         Dim pReturnedString As IntPtr
         Try
@@ -134,7 +133,6 @@ Public Class clsInifile
     'lire dans une section déjà définie, la valeur de la clé dont nous avons besoin.
     Public Function GetKeyName(ByVal sFileName As String, ByVal sSectionName As String, ByVal sKeyName As String) As String
         Dim nSize As Integer
-        Dim nLen As Integer
         Dim pReturnedString As IntPtr
         Dim strKeyValue As String
 

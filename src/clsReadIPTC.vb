@@ -29,7 +29,6 @@ Friend Class clsMetaIPTC
         Dim iLoc As Integer
         Dim iFichier As Integer
         Dim iEnd As Integer
-        Dim tmp As Object
         Try
 
             ' One element is kept so the loop after the walk always has something to scan. Its
@@ -92,7 +91,6 @@ Friend Class clsMetaIPTC
             If m_IPTC.Tags.Count > 0 Then
                 For i As Integer = 0 To m_IPTC.Tags.Count - 1
                     Dim Name As String = ""
-                    tmp = m_IPTC.Tags(i)
                     Dim sTagValue As String = m_IPTC.Tags(i).GetTagNameIPTC(Name)
                     Dim DataSetNum As Integer = CInt(m_IPTC.Tags(i).DataSetNumber)
                     If sTagValue <> "" Then

@@ -454,7 +454,6 @@ Public Class clsRegistry
         ' Retrieve the SafeRegistryHandle to the registry key.
         Dim handle As System.Runtime.InteropServices.SafeHandle = CType(info.GetValue(RegisteryKey), System.Runtime.InteropServices.SafeHandle)
         ' Return the dangerous handle.
-        Dim test As IntPtr = handle.DangerousGetHandle()
         Return handle.DangerousGetHandle()
     End Function
 

@@ -285,8 +285,6 @@ Partial Public Class frmConfigLayout
             MyCD.Color = Me.PictureBox_BackColor.BackColor
             If (MyCD.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 ' show the color 
-                Dim mColor As Color = MyCD.Color
-                Dim result As Int32 = Convert.ToInt32(mColor.ToArgb)
                 Me.PictureBox_BackColor.BackColor = MyCD.Color
             End If
         Catch exc As Exception
@@ -332,13 +330,8 @@ Partial Public Class frmConfigLayout
             Me.ColorDialog1.Color = Me.PictureBox_ColorGTitle.BackColor
 
             If Me.ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim mColor As Color = Me.ColorDialog1.Color
-
-                'Conversion ...
-                Dim result As Int32 = Convert.ToInt32(mColor.ToArgb)
-
-                ' The local mColor hides the field, so Me is needed here; only the gallery title
-                ' picker stores its colour in the field, the other pickers leave it unchanged.
+                ' Only the gallery title picker stores its colour in the field, the other pickers
+                ' leave it unchanged.
                 Me.mColor = Me.ColorDialog1.Color
 
                 'Reprise Code Couleur Suivant Dialog
@@ -382,10 +375,6 @@ Partial Public Class frmConfigLayout
             Me.ColorDialog1.Color = Me.PictureBox_ColorPhTitle.BackColor
 
             If Me.ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim mColor As Color = Me.ColorDialog1.Color
-
-                'Conversion ...
-                Dim result As Int32 = Convert.ToInt32(mColor.ToArgb)
 
                 'Reprise Code Couleur Suivant Dialog
                 Me.PictureBox_ColorPhTitle.BackColor = Me.ColorDialog1.Color
@@ -429,10 +418,6 @@ Partial Public Class frmConfigLayout
             Me.ColorDialog1.Color = Me.PictureBox_ColorPhDesc.BackColor
 
             If Me.ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim mColor As Color = Me.ColorDialog1.Color
-
-                'Conversion ...
-                Dim result As Int32 = Convert.ToInt32(mColor.ToArgb)
                 'Reprise Code Couleur Suivant Dialog
                 Me.PictureBox_ColorPhDesc.BackColor = Me.ColorDialog1.Color
 
@@ -474,10 +459,6 @@ Partial Public Class frmConfigLayout
             Me.ColorDialog1.Color = Me.PictureBox_ColorLink.BackColor
 
             If Me.ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim mColor As Color = Me.ColorDialog1.Color
-
-                'Conversion ...
-                Dim result As Int32 = Convert.ToInt32(mColor.ToArgb)
                 'Reprise Code Couleur Suivant Dialog
                 Me.PictureBox_ColorLink.BackColor = Me.ColorDialog1.Color
 

@@ -22,11 +22,6 @@ Partial Public Class frmConfigLayout
             ColorDialog1.Color = PictureBox_ColorDate.BackColor
 
             If ColorDialog1.ShowDialog() = DialogResult.OK Then
-                ' Transformation du type de Color en type Integer
-
-                Dim System_Color As System.Drawing.Color = ColorDialog1.Color
-                Dim V_Color As Integer = Convert.ToInt32(System_Color.ToArgb())
-
                 PictureBox_ColorDate.BackColor = ColorDialog1.Color
             End If
 
@@ -74,11 +69,6 @@ Partial Public Class frmConfigLayout
             ColorDialog1.Color = PictureBox_ColorCnt.BackColor
 
             If ColorDialog1.ShowDialog() = DialogResult.OK Then
-                ' Transformation du type de Color en type Integer
-
-                Dim System_Color As System.Drawing.Color = ColorDialog1.Color
-                Dim V_Color As Integer = Convert.ToInt32(System_Color.ToArgb())
-
                 PictureBox_ColorCnt.BackColor = ColorDialog1.Color
             End If
 

@@ -20,13 +20,11 @@ Partial Public Class frmConfigLayout
       ' every exit, including the early one above.
       Call DisbledButton(True)
       Dim Lines(0) As String
-      Dim resExists As Boolean = False
       Dim ts As String = String.Empty
       Dim sFile As String
       Dim sSr As System.IO.StreamReader = Nothing
       Dim sSw As System.IO.StreamWriter = Nothing
       Dim fsWrite As FileStream
-      Dim fsRead As Boolean = False
       '--------------------------- File xml_gallery.xml --------------------------------
       Try
         sFile = sPath & "xml_gallery.xml"
@@ -406,7 +404,6 @@ Partial Public Class frmConfigLayout
         ' Every file at the top level of SourcesFiles beside the program is copied. Subfolders are
         ' ignored.
         Dim files As String() = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles", "*.*", SearchOption.TopDirectoryOnly)
-        Dim aFiles As New ListViewItem
         Dim sPathDest As String = ""
         For Each strSourcesFileName As String In files
           ' sRepDest must end with a backslash, since the bare file name is appended to it.

@@ -86,7 +86,6 @@ Public Class frmLayout
 
             'Récupération des fichiers source
             Dim sSourceFilesArray As String() = Directory.GetFiles(sSourcePathDir, "*.*", SearchOption.TopDirectoryOnly)
-            Dim _ListViewItem As New ListViewItem
             Dim sRepDestFile As String
             Dim sMaj As String = ""
             Dim iRep As Integer
@@ -396,7 +395,7 @@ Public Class frmLayout
                 ' ToArgb puts alpha in the top byte, so Hex gives eight digits for an opaque
                 ' colour and the last six are RRGGBB. Example: opaque red gives FFFF0000, stored
                 ' as FF0000.
-                Dim sCode As Integer = Convert.ToInt32(monCodeCouleur.ToArgb())
+                Dim sCode As Integer = monCodeCouleur.ToArgb()
 
                 ' The four picker buttons share this handler. The clicked button (sender) tells
                 ' which colour to set.
@@ -848,7 +847,6 @@ Public Class frmLayout
 
             'Variables pour le traitement
             Dim sNewLine(0) As String
-            Dim bFlagTitle As Boolean = False
             Dim sLine As String = String.Empty
             Dim oSR As System.IO.StreamReader = Nothing
 
@@ -1143,9 +1141,7 @@ Public Class frmLayout
                 Else
                     'Copier les sources
                     Dim sSourceFilesArray As String() = Directory.GetFiles(System.AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles", "*.*", SearchOption.TopDirectoryOnly)
-                    Dim _ListViewItem As New ListViewItem
                     Dim sRepDestFile As String
-                    Dim sMaj As String = ""
                     For Each _Source As String In sSourceFilesArray
                         sRepDestFile = sRepDest & _Source.Substring(_Source.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                         File.Copy(_Source, sRepDestFile, True)

@@ -136,7 +136,7 @@ Partial Public Class frmMain
         End If
 
         ' MAJ compteur
-        Label_Cnt.Text = CType(ListView_Image.Items.Count, String) & " " & vbRight(Label_Cnt.Text, Label_Cnt.Text.Length - vbInStr(1, Label_Cnt.Text, " "))
+        Label_Cnt.Text = ListView_Image.Items.Count & " " & vbRight(Label_Cnt.Text, Label_Cnt.Text.Length - vbInStr(1, Label_Cnt.Text, " "))
 
     End Sub
 
@@ -192,7 +192,7 @@ Partial Public Class frmMain
             frmView.Activate()
 
             ' ouvrir la fenetre de visualisation de l'image selectioner dans la liste.
-            frmView.ShowImage(CType(ListView_Image.FocusedItem.SubItems(7).Text & ListView_Image.FocusedItem.Text, String))
+            frmView.ShowImage(ListView_Image.FocusedItem.SubItems(7).Text & ListView_Image.FocusedItem.Text)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & Environment.NewLine & " (Button_View_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)

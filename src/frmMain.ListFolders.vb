@@ -39,7 +39,6 @@ Partial Public Class frmMain
             ' never steps the bar.
             ProgressBar1.Maximum = jpgFileEntries.GetUpperBound(0) + 1
             Dim ListviewItem As New ListViewItem
-            Dim lvc As Integer = 1
             'Parcourons la Liste 
             For Each fileName As String In jpgFileEntries
                 'ListView

@@ -22,8 +22,6 @@ Partial Public Class frmMain
             Me.BackgroundImage = BG_Image
             Me.Label_Etape.Text = "" 'Supprimer texte edt du designer: N'arrive pas a effacer label defini en designer, sert a refaire apparaitre tout de suite le texte apres un appel reussi (text filechange)
 
-            Dim fPathName As String = AppDomain.CurrentDomain.BaseDirectory & "\" & System.Reflection.Assembly.GetExecutingAssembly().GetName().Name & ".ini"
-
             '----------------- TRADUCTION
             Dim FirstBoot As String
             ' This path is set before Language() runs below.
@@ -54,18 +52,13 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-            Dim message As String
             ' The method name is appended so the message shows where the error was raised.
-            message = ex.Message & Environment.NewLine & " (frmMain_Load)"
-            MessageBox.Show(message, V_Error & " - " & My.Application.Info.AssemblyName & "  " & "Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message & Environment.NewLine & " (frmMain_Load)", V_Error & " - " & My.Application.Info.AssemblyName & "  " & "Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub Button_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Exit.Click
         Try
-            '------------ Chemin vers le fichier exe de l'application
-            Dim fPathName As String = AppDomain.CurrentDomain.BaseDirectory & "\" & System.Reflection.Assembly.GetExecutingAssembly().GetName().Name & ".ini"
-
             ' Settings are written before the Ctrl check, so they are saved on both paths.
             SetRegistryConfig()
 
@@ -79,9 +72,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-            Dim message As String
-            message = ex.Message & Environment.NewLine & " (Button_Exit_Click)"
-            MessageBox.Show(message, V_Error & " - " & My.Application.Info.AssemblyName & "  " & "Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message & Environment.NewLine & " (Button_Exit_Click)", V_Error & " - " & My.Application.Info.AssemblyName & "  " & "Version " & My.Application.Info.Version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

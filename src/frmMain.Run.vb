@@ -236,13 +236,13 @@ Partial Public Class frmMain
                 'Tiré grandeur originalle
                 If RadioButton_GetHeight.Checked Or (RadioButton_GetWidth.Checked And CheckBox_DetectPictureSize.Checked And iOriginalWidth < iOriginalHeight) Then
                     'Hauteur fixe (changer seulement si ajustement automatique et porait portrait)
-                    newImageHeight = CInt("120") 'La hauteur du fichier que l'on veux foutre dans la bdd
+                    newImageHeight = CInt(V_ThumbSizeHeight) 'La hauteur du fichier que l'on veux foutre dans la bdd
                     newImageWidth = CInt((newImageHeight * iOriginalWidth) / iOriginalHeight) ' Width = (desireHeight * OriginalWidth) /  OriginalHeight
                 ElseIf iOriginalWidth > iOriginalHeight Then 'Largeur Fixe
-                    newImageWidth = CInt("160") 'La largeur du fichier que l'on veux foutre dans la bdd
+                    newImageWidth = CInt(V_ThumbSizeWidth) 'La largeur du fichier que l'on veux foutre dans la bdd
                     newImageHeight = CInt((newImageWidth * iOriginalHeight) / iOriginalWidth) ' Height = (desireWidth * OriginalHeight) /  OriginalWidth
                 Else 'Largeur Fixe
-                    newImageHeight = CInt("160") 'La largeur du fichier que l'on veux foutre dans la bdd
+                    newImageHeight = CInt(V_ThumbSizeWidth) 'La largeur du fichier que l'on veux foutre dans la bdd
                     newImageWidth = CInt((newImageHeight * iOriginalWidth) / iOriginalHeight) ' Width = (desireHeight * OriginalWidth) /  OriginalHeight
                 End If
 
@@ -362,7 +362,6 @@ Partial Public Class frmMain
                     ' the XML, where its relative DOCTYPE and stylesheet references look. A
                     ' missing folder throws and restores.
                     Dim aSourceFil As String() = Directory.GetFiles(System.AppDomain.CurrentDomain.BaseDirectory & "SourcesFiles", "*.*", SearchOption.TopDirectoryOnly)
-                    Dim LvItem As New ListViewItem
                     Dim sMaj = ""
 
                     Dim sFile As String

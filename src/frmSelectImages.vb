@@ -25,7 +25,6 @@ Public Class frmSelectImages
             Me.Button_View.Enabled = False
             Me.Button_AddImages.Enabled = False
             Me.ImageList1.Images.Clear()
-            Dim myImgList As ImageList = New ImageList
             Dim ImagesFileList() As String = System.IO.Directory.GetFiles(frmMain.TextBox_RepSource.Text, "*.*").Where(Function(f) f.EndsWith(".jpg", StringComparison.OrdinalIgnoreCase)).ToArray()
             Me.ProgressBar1.Value = 0
             ' One step per file: 12 files give an upper bound of 11 and a Maximum of 12. An empty
@@ -37,7 +36,6 @@ Public Class frmSelectImages
             ' is checked after each file.
             Application.DoEvents()
             Dim t As Integer = 0
-            Dim lineitem As New ListViewItem()
             For Each ImageFile As String In ImagesFileList
                 '*** Initialise
                 Dim bm As Bitmap = Nothing

@@ -36,7 +36,6 @@ Public Class frmSelectionImages
 
             ' Supprime toutes les images de la liste 
             ImageList1.Images.Clear()
-            Dim ImageTempList As New ImageList
 
             Dim oImage As Bitmap
             Dim oImageThumb As Bitmap
@@ -64,7 +63,6 @@ Public Class frmSelectionImages
 
             ' Initialise les variables
             Dim i As Integer = 0
-            Dim oListViewItem As New ListViewItem
 
             ' Ajoute toutes les images dans la liste (avec redimensionnement des images)
             For Each sImage As String In sImagesList

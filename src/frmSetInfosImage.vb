@@ -119,10 +119,10 @@ Public Class frmSetInfosImage
                 TableMsg = {V_Warning, " -", My.Application.Info.AssemblyName, "  Version ", My.Application.Info.Version.ToString}
                 ResultMsg = MessageBox.Show(errMsg, String.Concat(TableMsg), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
 
-                ' DialogResult.OK is 1. Cancel only skips saving; the move to the other picture
-                ' still happens below. A save refused for a forbidden character keeps this
-                ' picture, so the edits are not lost.
-                If ResultMsg = 1 Then   'Modifications doivent être faites
+                ' Cancel only skips saving; the move to the other picture still happens below. A
+                ' save refused for a forbidden character keeps this picture, so the edits are not
+                ' lost.
+                If ResultMsg = Windows.Forms.DialogResult.OK Then   'Modifications doivent être faites
                     Button_Set_Click(sender, e)
                     If Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) Or _
                        Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) Or _
@@ -194,7 +194,7 @@ Public Class frmSetInfosImage
                 TableMsg = {V_Warning, " -", My.Application.Info.AssemblyName, "  Version ", My.Application.Info.Version.ToString}
                 ResultMsg = MessageBox.Show(errMsg, String.Concat(TableMsg), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
 
-                If ResultMsg = 1 Then   'Modifications doivent être faites
+                If ResultMsg = Windows.Forms.DialogResult.OK Then   'Modifications doivent être faites
                     Button_Set_Click(sender, e)
                     If Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(1).Text.Equals(TextBox_Titre.Text) Or _
                        Not frmMain.ListView_Image.Items(CInt(TextBox_ImageIndex.Text)).SubItems(2).Text.Equals(TextBox_Desc.Text) Or _
