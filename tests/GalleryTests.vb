@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports PhotoGalleryGenerator
 
-''' <summary>Jobs 12 and 14: the gallery run, and saving and opening a list.</summary>
+''' <summary>The gallery run, and saving and opening a list.</summary>
 <Collection("App")>
 Public Class GalleryTests
 

@@ -3,7 +3,7 @@ Imports System.Xml
 Imports System.Xml.Xsl
 Imports PhotoGalleryGenerator
 
-''' <summary>Jobs 13 and 15: the support files, the layout window and View gallery.</summary>
+''' <summary>The support files, the layout window and View gallery.</summary>
 <Collection("App")>
 Public Class LayoutTests
 

@@ -1,6 +1,6 @@
 Imports PhotoGalleryGenerator
 
-''' <summary>Jobs 3 to 8 and 11: folders, loading, selecting, editing the list, sizes.</summary>
+''' <summary>Folders, loading, selecting, editing the list, sizes.</summary>
 <Collection("App")>
 Public Class ListTests
 
